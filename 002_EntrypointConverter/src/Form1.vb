@@ -5,9 +5,9 @@ Public Class Form1
             Return Val("&H" & HexValue)
         Else
             ' The trailing & reads the literal as a Long, so eight digits such as FFFFFFFF give
-            ' 4294967295 instead of wrapping to -1 as an Integer. Sums of two addresses then stay
-            ' positive.
-            Return Val("&H" & HexValue & "&")
+            ' 4294967295 instead of wrapping to -1 as an Integer. Mono's Val ignores the &, so the
+            ' low 32 bits are taken as unsigned. Sums of two addresses then stay positive.
+            Return Val("&H" & HexValue & "&") And &HFFFFFFFFL
         End If
     End Function
 

@@ -43,10 +43,6 @@ Partial Public Class LngEditForm
     Private sFileName As String = Nothing
     Private sFileNameShort As String = Nothing ' without extension
     ' Content of file header
-    Private Structure clHeader
-        Dim sHex As String
-        Dim sPrintable As String
-    End Structure
     ''' <summary>
     ''' clHeader is a Structure, so assigning clh copies it and a copy changed elsewhere leaves clh
     ''' as it was. Both of its strings start as Nothing.
