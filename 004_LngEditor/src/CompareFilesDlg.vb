@@ -197,7 +197,7 @@ Public Class CompareFilesDlg
         k = 0
         x = 0
         ' Each index record starts with a length byte. A zero length (except the first record and
-        ' records from numVisibleLabels on) is followed by a 2-byte record number and 1 high byte.
+        ' records after numVisibleLabels) is followed by a 2-byte record number and 1 high byte.
         ' Every other record carries a 3-byte bit position.
         While fs.Position < nSize
 
@@ -207,7 +207,7 @@ Public Class CompareFilesDlg
             Dim bytesBitPos() As Byte
             Dim posBit As Integer
             Dim posCh As Integer
-            If BytesValue = CType(0, Byte) AndAlso k > 1 AndAlso k < clh.numVisibleLabels Then
+            If BytesValue = CType(0, Byte) AndAlso k > 1 AndAlso k <= clh.numVisibleLabels Then
                 posBit = My.Forms.LngEditForm.GetIntFromBytes(bR.ReadBytes(2))
                 posCh = My.Forms.LngEditForm.GetIntFromBytes(bR.ReadBytes(1))
                 saBitPos.Add(posBit)
@@ -315,6 +315,8 @@ Public Class CompareFilesDlg
                 Next
                 codesbl += 1
                 bitPos.Add(cntSub)
+                ' Every node below an inner node of this length is a node of the next length.
+                summbit = cntSub * 2
 
 
             End If

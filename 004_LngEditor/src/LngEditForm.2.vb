@@ -200,12 +200,12 @@ Partial Public Class LngEditForm
         Catch ex As Exception
             ReDim bytesByte(e)
             bitscol.CopyTo(bytesByte, 0)
-        End Try
 
-        ' The extra byte holds only the False spare bit, so it is zero and is dropped here.
-        If bytesByte(bytesByte.Length - 1) = 0 Then
-            ReDim Preserve bytesByte(bytesByte.Length - 2)
-        End If
+            ' The extra byte holds only the False spare bit, so it is zero and is dropped here.
+            If bytesByte(bytesByte.Length - 1) = 0 Then
+                ReDim Preserve bytesByte(bytesByte.Length - 2)
+            End If
+        End Try
 
         Dim unknownBytesLen As Integer = 0
 
@@ -373,7 +373,7 @@ Partial Public Class LngEditForm
         Dim fi As New FileInfo(sf)
         Dim fs As FileStream
         Try
-            fs = fi.OpenWrite
+            fs = fi.Create
         Catch ex As Exception
             MsgBox("File is locked by enather process", vbExclamation)
             Return

@@ -174,7 +174,7 @@ Partial Public Class LngEditForm
             count += 1
             Dim c As Byte = br.ReadByte()
             strlen += c
-            If c = 0 AndAlso count > 1 AndAlso count < clh.numVisibleLabels Then
+            If c = 0 AndAlso count > 1 AndAlso count <= clh.numVisibleLabels Then
                 Dim nSubPos As Integer = GetIntFromBytes(br.ReadBytes(2))
                 Dim nSubLen As Integer = GetIntFromBytes(br.ReadBytes(1))
                 saBitPos.Add(nSubPos)
@@ -296,6 +296,8 @@ Partial Public Class LngEditForm
             Next
             pchlb += 1
             arrCharLengthSpecification.Add(i5)
+            ' Every node below an inner node of this level is a node of the next level.
+            c1 = i5 * 2
         Next
         '
         ' fill symb with chars from bloks

@@ -22,6 +22,10 @@ Module Ui
         Return target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
     End Function
 
+    Public Sub SetPrivate(ByVal target As Object, ByVal name As String, ByVal value As Object)
+        target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(target, value)
+    End Sub
+
     ''' <summary>Gives the box the focus, as a click would, then types the text into it.</summary>
     Public Sub TypeInto(ByVal box As Control, ByVal text As String)
         box.Focus()

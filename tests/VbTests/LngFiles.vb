@@ -1,0 +1,52 @@
+Imports System.IO
+Imports LngEditor
+
+''' <summary>
+''' .lng files made and read by LngEditForm's own SaveBin and LoadLngFile, without dialogs.
+''' </summary>
+Module LngFiles
+
+    Public Function TempPath(ByVal name As String) As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(dir)
+        Return Path.Combine(dir, name)
+    End Function
+
+    ''' <summary>A main window holding these texts as if a file with them had been opened.</summary>
+    Public Function FormWithTexts(ByVal ParamArray texts() As String) As LngEditForm
+        Dim f As New LngEditForm
+        Dim clh As New LngEditForm.clHeader With {
+            .header = New Byte() {1, 0, 0},
+            .numVisibleLabels = CShort(texts.Length + 1),
+            .TextPackVersion = System.Text.Encoding.ASCII.GetBytes("V1.0"),
+            .sLanguage = "English"}
+        SetPrivate(f, "clh", clh)
+        TextsOf(f).AddRange(texts)
+        Return f
+    End Function
+
+    Public Function TextsOf(ByVal f As LngEditForm) As ArrayList
+        Return GetPrivate(f, "SarrText")
+    End Function
+
+    Public Sub SaveBin(ByVal f As LngEditForm, ByVal file As String)
+        CallPrivate(f, "SaveBin", New FileStream(file, FileMode.Create))
+    End Sub
+
+    ''' <summary>Opens the file in a new main window and returns its texts.</summary>
+    Public Function Reopen(ByVal file As String) As String()
+        Using f As New LngEditForm
+            CallPrivate(f, "LoadLngFile", file)
+            Return TextsOf(f).Cast(Of String).ToArray()
+        End Using
+    End Function
+
+    Public Function RoundTrip(ByVal ParamArray texts() As String) As String()
+        Dim file As String = TempPath("round.lng")
+        Using f As LngEditForm = FormWithTexts(texts)
+            SaveBin(f, file)
+        End Using
+        Return Reopen(file)
+    End Function
+
+End Module
