@@ -63,8 +63,8 @@ Public Class DesDlg
         Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
 
             Dim xmlNode1 As XmlNode = x, xmlNode2 As XmlNode = y
-            Dim sid1 As String = xmlNode1.Attributes.Item("ID").Value
-            Dim sid2 As String = xmlNode2.Attributes.Item("ID").Value
+            Dim sid1 As String = xmlNode1.Attributes("ID").Value
+            Dim sid2 As String = xmlNode2.Attributes("ID").Value
             Dim iid1 As Integer = 0
             Dim iid2 As Integer = 0
 
@@ -169,7 +169,7 @@ Public Class DesDlg
             For Each x_node In node_root.ChildNodes
                 ' IDs are matched as decimal text, so an attribute like "007" is not found for ID
                 ' 7 and a new entry is added instead.
-                If x_node.Attributes.Item("ID").Value.Equals(Me.StringID.ToString) Then
+                If x_node.Attributes("ID").Value.Equals(Me.StringID.ToString) Then
                     chn_ = x_node
                     Me.Description = x_node.InnerText
                     Exit For

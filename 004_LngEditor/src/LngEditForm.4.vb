@@ -593,7 +593,7 @@ Partial Public Class LngEditForm
                     ' applied.
                     If MsgBox("Do you whant validate every symbol? (Very slow but safe)", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "语言包编辑器_示例工作室") = MsgBoxResult.Yes Then check_num = True
                     For Each nd As XmlNode In VM.ChildNodes
-                        Dim id_st As String = nd.Attributes.Item("ID").Value
+                        Dim id_st As String = nd.Attributes("ID").Value
                         Dim new_text As String = nd.InnerText
 
                         Dim test_text As Boolean = True

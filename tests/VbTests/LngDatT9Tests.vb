@@ -68,7 +68,7 @@ Public Class LngDatT9Tests
             Assert.Equal({"1|20|5|2|ab c", "2|20|4|1|cab", "3|10|0|0|"}, BlockRows(t9).Take(3).ToArray())
 
             ' Apply, then Cancel: the sizes stay as they were.
-            WithDialog(Sub() t9.btnBlocks.PerformClick(),
+            Answer(Sub() t9.btnBlocks.PerformClick(),
                        Sub(d)
                            Dim dlg As T9AdditionalForm = d
                            Assert.Equal("Words: 2" & vbCrLf & "Size: 20" & vbCrLf & "Fill: 5", dlg.Button1.Text)
@@ -79,7 +79,7 @@ Public Class LngDatT9Tests
             Assert.Equal("1|20|5|2|ab c", BlockRows(t9)(0))
 
             ' Apply, then OK: 180 more bytes, 18 for each block.
-            WithDialog(Sub() t9.btnBlocks.PerformClick(),
+            Answer(Sub() t9.btnBlocks.PerformClick(),
                        Sub(d)
                            Dim dlg As T9AdditionalForm = d
                            dlg.tbAllSize.Text = "300"

@@ -12,6 +12,29 @@ Module LngFiles
         Return Path.Combine(dir, name)
     End Function
 
+    ''' <summary>A copy of Data/sample.lng: "CB", "en", "Open file", "Save file", "Exit", "Hello, World!", in English.</summary>
+    Public Function CopyOfSample() As String
+        Dim file As String = TempPath("sample.lng")
+        IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", "sample.lng"), file)
+        Return file
+    End Function
+
+    Public Sub Open(ByVal f As LngEditForm, ByVal file As String)
+        CallPrivate(f, "LoadLngFile", file)
+    End Sub
+
+    ''' <summary>The main window, shown as the program starts it, with the file opened.</summary>
+    Public Function MainWindowWith(ByVal file As String) As LngEditForm
+        Dim f As New LngEditForm
+        f.Show()
+        Open(f, file)
+        Return f
+    End Function
+
+    Public Function Labels(ByVal f As LngEditForm) As ListView
+        Return GetPrivate(f, "lvLabels")
+    End Function
+
     ''' <summary>A main window holding these texts as if a file with them had been opened.</summary>
     Public Function FormWithTexts(ByVal ParamArray texts() As String) As LngEditForm
         Dim f As New LngEditForm
@@ -36,7 +59,7 @@ Module LngFiles
     ''' <summary>Opens the file in a new main window and returns its texts.</summary>
     Public Function Reopen(ByVal file As String) As String()
         Using f As New LngEditForm
-            CallPrivate(f, "LoadLngFile", file)
+            Open(f, file)
             Return TextsOf(f).Cast(Of String).ToArray()
         End Using
     End Function

@@ -33,7 +33,7 @@ Public Class LngRoundTripTests
         End Using
         Dim texts() As String = {"CB", "en", "short"}
         Using f As LngEditForm = FormWithTexts(texts)
-            WithDialog(Sub() CallPrivate(f, "SaveAsLng", file), Sub(msg) msg.Close())
+            Answer(Sub() CallPrivate(f, "SaveAsLng", file), Click(DialogResult.OK))
         End Using
         Dim saved As String = TempPath("fresh.lng")
         Using f As LngEditForm = FormWithTexts(texts)

@@ -5,12 +5,15 @@ Imports System.Reflection
 
 ''' <summary>
 ''' What the tests need to drive the forms as a user would: private members reached by
-''' reflection, typing into a box that has the focus, and a modal dialog answered while it is open.
+''' reflection, typing into a box that has the focus, and modal dialogs answered while they are
+''' open.
 ''' </summary>
 Module Ui
 
+    Private Const AnyInstance As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+
     Public Function CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
-        Dim m As MethodInfo = target.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, Type.GetTypeArray(args), Nothing)
+        Dim m As MethodInfo = target.GetType().GetMethod(name, AnyInstance, Nothing, Type.GetTypeArray(args), Nothing)
         Try
             Return m.Invoke(target, args)
         Catch ex As TargetInvocationException
@@ -18,12 +21,20 @@ Module Ui
         End Try
     End Function
 
+    ''' <summary>A field or property of the object, declared on its class or a base class.</summary>
     Public Function GetPrivate(ByVal target As Object, ByVal name As String) As Object
-        Return target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target)
+        Dim t As Type = target.GetType()
+        Do
+            Dim f As FieldInfo = t.GetField(name, AnyInstance Or BindingFlags.DeclaredOnly)
+            If f IsNot Nothing Then Return f.GetValue(target)
+            Dim p As PropertyInfo = t.GetProperty(name, AnyInstance Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return p.GetValue(target)
+            t = t.BaseType
+        Loop
     End Function
 
     Public Sub SetPrivate(ByVal target As Object, ByVal name As String, ByVal value As Object)
-        target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(target, value)
+        target.GetType().GetField(name, AnyInstance).SetValue(target, value)
     End Sub
 
     ''' <summary>Gives the box the focus, as a click would, then types the text into it.</summary>
@@ -35,27 +46,49 @@ Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs the action, which opens a modal dialog, and hands that dialog to answer once it is up;
-    ''' answer must close it. Returns the dialog.
+    ''' Runs the action and answers, in turn, each modal dialog it opens; an answer must close its
+    ''' dialog. A dialog left over, or an answer that fails, is closed, and the test fails.
     ''' </summary>
-    Public Function WithDialog(ByVal action As Action, ByVal answer As Action(Of Form)) As Form
-        Dim before As New List(Of Form)(Application.OpenForms.Cast(Of Form))
-        Dim dialog As Form = Nothing
+    Public Sub Answer(ByVal action As Action, ByVal ParamArray answers() As Action(Of Form))
+        Dim seen As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim n As Integer = 0
+        Dim failure As Exception = Nothing
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If Not before.Contains(f) AndAlso f.Modal AndAlso f.Visible Then
-                                       t.Stop()
-                                       dialog = f
-                                       answer(f)
-                                       Exit For
-                                   End If
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                   If seen.Contains(f) OrElse Not f.Modal OrElse Not f.Visible Then Continue For
+                                   seen.Add(f)
+                                   Try
+                                       If n >= answers.Length Then Throw New Exception("Unexpected dialog: " & f.Text)
+                                       n += 1
+                                       answers(n - 1)(f)
+                                   Catch ex As Exception
+                                       If failure Is Nothing Then failure = ex
+                                       f.Close()
+                                   End Try
                                Next
                            End Sub
         t.Start()
-        action()
-        t.Stop()
-        Return dialog
+        Try
+            action()
+        Finally
+            t.Stop()
+        End Try
+        If failure IsNot Nothing Then Throw New Exception("A dialog answer failed", failure)
+        Assert.Equal(answers.Length, n)
+    End Sub
+
+    ''' <summary>Answers a message box with the given button.</summary>
+    Public Function Click(ByVal result As DialogResult) As Action(Of Form)
+        Return Sub(f) f.DialogResult = result
+    End Function
+
+    ''' <summary>Answers an open or save file dialog with this file, as if typed and confirmed.</summary>
+    Public Function Choose(ByVal dialog As FileDialog, ByVal file As String) As Action(Of Form)
+        Return Sub(f)
+                   CType(GetPrivate(dialog, "fileNameComboBox"), ComboBox).Text = file
+                   CType(GetPrivate(dialog, "openSaveButton"), Button).PerformClick()
+               End Sub
     End Function
 
 End Module
