@@ -23,9 +23,9 @@ Public Class ChangesAndDescriptionTests
         Using main As LngEditForm = MainWindowWith(lng)
             Answer(Sub() main.LoadChangesToolStripMenuItem.PerformClick(),
                    Choose(main.OpenFileDialog1, changes), Click(DialogResult.Yes), Click(DialogResult.OK))
-            Assert.Equal({"CB", "en", "Open file", "Save a file", "Exit", "Hello, World!"}, TextsOf(main).Cast(Of String))
+            Assert.Equal({"CB", "en", "Open file", "Save a file", "Exit", "Hello, World!", "Yes", "No", "Cancel", "Help", "About", "Settings"}, TextsOf(main).Cast(Of String))
             Assert.Equal("Save a file", Labels(main).Items(3).SubItems(1).Text)
-            Assert.Equal({-1, -1, -1, 0, -1, -1}, Labels(main).Items.Cast(Of ListViewItem).Select(Function(i) i.ImageIndex))
+            Assert.Equal({-1, -1, -1, 0, -1, -1, -1, -1, -1, -1, -1, -1}, Labels(main).Items.Cast(Of ListViewItem).Select(Function(i) i.ImageIndex))
         End Using
     End Sub
 

@@ -6,13 +6,15 @@ Imports LngEditor
 ''' </summary>
 Module LngFiles
 
+    Public Const SettingsKey As String = "语言包编辑器_zenlalia"
+
     Public Function TempPath(ByVal name As String) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(dir)
         Return Path.Combine(dir, name)
     End Function
 
-    ''' <summary>A copy of Data/sample.lng: "CB", "en", "Open file", "Save file", "Exit", "Hello, World!", in English.</summary>
+    ''' <summary>A copy of Data/sample.lng, in English: "CB", "en", "Open file", "Save file", "Exit", "Hello, World!", "Yes", "No", "Cancel", "Help", "About", "Settings".</summary>
     Public Function CopyOfSample() As String
         Dim file As String = TempPath("sample.lng")
         IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", "sample.lng"), file)
@@ -25,6 +27,8 @@ Module LngFiles
 
     ''' <summary>The main window, shown as the program starts it, with the file opened.</summary>
     Public Function MainWindowWith(ByVal file As String) As LngEditForm
+        ' Starts from the default settings, not from those a test before kept in the registry.
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree(SettingsKey, False)
         Dim f As New LngEditForm
         f.Show()
         Open(f, file)
@@ -33,6 +37,11 @@ Module LngFiles
 
     Public Function Labels(ByVal f As LngEditForm) As ListView
         Return GetPrivate(f, "lvLabels")
+    End Function
+
+    ''' <summary>Each row of the list as "ID|text|description".</summary>
+    Public Function Rows(ByVal lv As ListView) As String()
+        Return lv.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray()
     End Function
 
     ''' <summary>A main window holding these texts as if a file with them had been opened.</summary>

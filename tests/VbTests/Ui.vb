@@ -83,9 +83,10 @@ Module Ui
         Return Sub(f) f.DialogResult = result
     End Function
 
-    ''' <summary>Answers an open or save file dialog with this file, as if typed and confirmed.</summary>
-    Public Function Choose(ByVal dialog As FileDialog, ByVal file As String) As Action(Of Form)
+    ''' <summary>Answers an open or save file dialog with this file and file type, as if typed and confirmed.</summary>
+    Public Function Choose(ByVal dialog As FileDialog, ByVal file As String, Optional ByVal filterIndex As Integer = 1) As Action(Of Form)
         Return Sub(f)
+                   CType(GetPrivate(dialog, "fileTypeComboBox"), ComboBox).SelectedIndex = filterIndex - 1
                    CType(GetPrivate(dialog, "fileNameComboBox"), ComboBox).Text = file
                    CType(GetPrivate(dialog, "openSaveButton"), Button).PerformClick()
                End Sub
