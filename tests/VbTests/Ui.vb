@@ -53,19 +53,30 @@ Module Ui
         Dim seen As New List(Of Form)(Application.OpenForms.Cast(Of Form))
         Dim n As Integer = 0
         Dim failure As Exception = Nothing
+        Dim deadline As Date = Date.Now.AddSeconds(30)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                   If seen.Contains(f) OrElse Not f.Modal OrElse Not f.Visible Then Continue For
-                                   seen.Add(f)
-                                   Try
-                                       If n >= answers.Length Then Throw New Exception("Unexpected dialog: " & f.Text)
-                                       n += 1
-                                       answers(n - 1)(f)
-                                   Catch ex As Exception
-                                       If failure Is Nothing Then failure = ex
+                                   If Not f.Modal OrElse Not f.Visible Then Continue For
+                                   If Date.Now > deadline Then
+                                       If failure Is Nothing Then failure = New TimeoutException("Dialog left open: " & f.Text)
                                        f.Close()
-                                   End Try
+                                   End If
+                                   If seen.Contains(f) Then Continue For
+                                   seen.Add(f)
+                                   Dim dialog As Form = f
+                                   Dim answer As Action(Of Form) = If(n < answers.Length, answers(n), Sub(d) Throw New Exception("Unexpected dialog: " & d.Text))
+                                   n += 1
+                                   ' Posted, not run here: an answer may open a dialog of its own, and the
+                                   ' timer does not tick again until this handler has returned.
+                                   dialog.BeginInvoke(Sub()
+                                                          Try
+                                                              answer(dialog)
+                                                          Catch ex As Exception
+                                                              If failure Is Nothing Then failure = ex
+                                                              dialog.Close()
+                                                          End Try
+                                                      End Sub)
                                Next
                            End Sub
         t.Start()
