@@ -62,7 +62,8 @@ Module Ui
                                        If failure Is Nothing Then failure = New TimeoutException("Dialog left open: " & f.Text)
                                        f.Close()
                                    End If
-                                   If seen.Contains(f) Then Continue For
+                                   ' Answered once shown: Load may still be filling the dialog before that.
+                                   If seen.Contains(f) OrElse Not CBool(GetPrivate(f, "shown_raised")) Then Continue For
                                    seen.Add(f)
                                    Dim dialog As Form = f
                                    Dim answer As Action(Of Form) = If(n < answers.Length, answers(n), Sub(d) Throw New Exception("Unexpected dialog: " & d.Text))
