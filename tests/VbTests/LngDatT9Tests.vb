@@ -3,15 +3,9 @@ Imports LngEditor
 
 Public Class LngDatT9Tests
 
-    Private Shared Function TempFile(ByVal name As String) As String
-        Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(dir)
-        Return Path.Combine(dir, name)
-    End Function
-
     <Fact>
     Public Sub OpenLngDatListsEveryRecord()
-        Dim dat As String = TempFile("LNG.DAT")
+        Dim dat As String = TempPath("LNG.DAT")
         Using bw As New BinaryWriter(File.Create(dat), System.Text.Encoding.Unicode)
             bw.Write("English".PadRight(10, vbNullChar).ToCharArray()) : bw.Write(1) : bw.Write(&H10203)
             bw.Write("Deutsch12X".ToCharArray()) : bw.Write(-2) : bw.Write(7)
@@ -23,8 +17,7 @@ Public Class LngDatT9Tests
             Try
                 Assert.Equal("LNG.DAT : " & dat, f.Text)
                 Assert.Equal(2, f.lvDat.Items.Count)
-                Dim rows = f.lvDat.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray()
-                Assert.Equal({"1|English|1|66051", "2|Deutsch12X|-2|7"}, rows)
+                Assert.Equal({"1|English|1|66051", "2|Deutsch12X|-2|7"}, Rows(f.lvDat))
             Finally
                 f.Close()
             End Try
@@ -33,7 +26,7 @@ Public Class LngDatT9Tests
 
     ' A WDB with the chars "abc", words "ab" and "c" in block 1 and "cab" in block 2.
     Private Shared Function MakeWdb() As String
-        Dim wdb As String = TempFile("test.wdb")
+        Dim wdb As String = TempPath("test.wdb")
         Dim blocks(9)() As Byte
         For i As Integer = 0 To 9
             blocks(i) = New Byte(9) {}
@@ -54,10 +47,6 @@ Public Class LngDatT9Tests
         Return wdb
     End Function
 
-    Private Shared Function BlockRows(ByVal t9 As T9Form) As String()
-        Return t9.lvBlocks.Items.Cast(Of ListViewItem).Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray()
-    End Function
-
     <Fact>
     Public Sub T9FormResizesBlocksAndSavesThem()
         Dim wdb As String = MakeWdb()
@@ -65,7 +54,7 @@ Public Class LngDatT9Tests
             t9.Show()
             CallPrivate(t9, "LoadWdb", wdb)
             Assert.Equal("abc", t9.tbChars.Text)
-            Assert.Equal({"1|20|5|2|ab c", "2|20|4|1|cab", "3|10|0|0|"}, BlockRows(t9).Take(3).ToArray())
+            Assert.Equal({"1|20|5|2|ab c", "2|20|4|1|cab", "3|10|0|0|"}, Rows(t9.lvBlocks).Take(3).ToArray())
 
             ' Apply, then Cancel: the sizes stay as they were.
             Answer(Sub() t9.btnBlocks.PerformClick(),
@@ -76,7 +65,7 @@ Public Class LngDatT9Tests
                            dlg.btnApply.PerformClick()
                            dlg.Cancel_Button.PerformClick()
                        End Sub)
-            Assert.Equal("1|20|5|2|ab c", BlockRows(t9)(0))
+            Assert.Equal("1|20|5|2|ab c", Rows(t9.lvBlocks)(0))
 
             ' Apply, then OK: 180 more bytes, 18 for each block.
             Answer(Sub() t9.btnBlocks.PerformClick(),
@@ -87,9 +76,9 @@ Public Class LngDatT9Tests
                            Assert.Equal("364", dlg.lbFileSize.Text)
                            dlg.OK_Button.PerformClick()
                        End Sub)
-            Assert.Equal({"1|38|5|2|ab c", "2|38|4|1|cab", "3|28|0|0|"}, BlockRows(t9).Take(3).ToArray())
+            Assert.Equal({"1|38|5|2|ab c", "2|38|4|1|cab", "3|28|0|0|"}, Rows(t9.lvBlocks).Take(3).ToArray())
 
-            Dim saved As String = TempFile("saved.wdb")
+            Dim saved As String = TempPath("saved.wdb")
             CallPrivate(t9, "SaveWdb", saved)
             Dim data() As Byte = File.ReadAllBytes(saved)
             Assert.Equal(58 + 6 + 300, data.Length)
@@ -99,7 +88,7 @@ Public Class LngDatT9Tests
                 again.Show()
                 CallPrivate(again, "LoadWdb", saved)
                 Assert.Equal("abc", again.tbChars.Text)
-                Assert.Equal(BlockRows(t9), BlockRows(again))
+                Assert.Equal(Rows(t9.lvBlocks), Rows(again.lvBlocks))
             End Using
         End Using
     End Sub
