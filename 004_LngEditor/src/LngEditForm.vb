@@ -45,7 +45,7 @@ Partial Public Class LngEditForm
     ' Content of file header
     ''' <summary>
     ''' clHeader is a Structure, so assigning clh copies it and a copy changed elsewhere leaves clh
-    ''' as it was. Both of its strings start as Nothing.
+    ''' as it was. Its strings and byte arrays start as Nothing.
     ''' </summary>
     Private clh As clHeader
 
