@@ -84,7 +84,7 @@ Public Class Form1
     End Sub
     Private Sub txtFullOffset_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFullOffset.TextChanged
 
-        If current_textbox = 3 And Len(txtFullOffsetBS.Text) = 8 Then
+        If current_textbox = 3 Then
 
             ' Cleared before ReverseEntrypoint, which may write its own length warning here.
             lblDebug.Text = ""

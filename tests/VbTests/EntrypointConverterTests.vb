@@ -17,6 +17,14 @@ Public Class EntrypointConverterTests
             TypeInto(f.txtFullOffset, "44000000")
             Assert.Equal("Full offset shorter than main address!", f.lblDebug.Text)
             Assert.Equal("20", f.txtHexEditorOffset.Text)
+
+            ' Emptied, then typed again one character at a time.
+            f.txtFullOffset.Text = ""
+            For Each c As Char In "44150000"
+                f.txtFullOffset.Text &= c
+            Next
+            Assert.Equal("10000", f.txtHexEditorOffset.Text)
+            Assert.Equal("00001544", f.txtFullOffsetBS.Text)
         End Using
     End Sub
 
