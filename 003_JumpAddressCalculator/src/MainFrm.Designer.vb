@@ -498,7 +498,7 @@ Partial Class MainFrm
         'MainFrm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(372, 145)
         Me.Controls.Add(Me.DelChckBox)
         Me.Controls.Add(Me.CpyHEXToStr)

@@ -34,7 +34,7 @@ Public Class MainFrm
         Dim addr As String = Trim(AddrTXT.Text)
         ' The last two hex digits decide the direction. A final byte of 44 or 45 is read as a
         ' byte-reversed absolute address, and anything else as an offset from the base.
-        Dim tempaddr As String = Mid(addr, Len(addr) - 1, 2)
+        Dim tempaddr As String = Strings.Right(addr, 2)
         Dim test As Long = Convert.ToInt64(tempaddr, 16)
         Dim y As Long
         Dim z As Long
@@ -49,12 +49,12 @@ Public Class MainFrm
                 y = y - 2
             Loop While y >= 1
             y = Convert.ToInt64(result, 16)
-            z = Convert.ToInt64(BaseAddrComBox.SelectedItem, 16)
+            z = Convert.ToInt64(BaseAddrComBox.Text, 16)
             ' Hex gives no leading zeros, so small offsets come out shorter than 8 digits.
             ResTXT.Text = Hex(y - z)
         Else
             y = Convert.ToInt64(AddrTXT.Text, 16)
-            z = Convert.ToInt64(BaseAddrComBox.SelectedItem, 16)
+            z = Convert.ToInt64(BaseAddrComBox.Text, 16)
             ' Example: offset "10" plus base 44140000 gives "44140010".
             addr = Convert.ToString(Hex(y + z))
             y = 1

@@ -7,6 +7,9 @@ Public Class JumpAddressCalculatorTests
         Using f As New MainFrm
             f.Show()
             Assert.Equal(2, f.BaseAddrComBox.SelectedIndex)
+            f.AddrTXT.Text = "5"
+            f.CalculateBut.PerformClick()
+            Assert.Equal("05001444", f.ResTXT.Text)
             f.AddrTXT.Text = "10"
             f.CalculateBut.PerformClick()
             Assert.Equal("10001444", f.ResTXT.Text)
@@ -24,6 +27,11 @@ Public Class JumpAddressCalculatorTests
             f.AddrTXT.Text = "10000245"
             f.CalculateBut.PerformClick()
             Assert.Equal("1000010", f.ResTXT.Text)
+
+            TypeInto(f.BaseAddrComBox, "44100000")
+            f.AddrTXT.Text = "10"
+            f.CalculateBut.PerformClick()
+            Assert.Equal("10001044", f.ResTXT.Text)
         End Using
     End Sub
 
@@ -95,6 +103,13 @@ Public Class JumpAddressCalculatorTests
         End Using
     End Sub
 
+    ''' <summary>Each button lies inside the form's client area, where a click reaches it.</summary>
+    Private Shared Sub AssertInside(ByVal f As Form, ByVal ParamArray buttons() As Button)
+        For Each b As Button In buttons
+            Assert.True(f.ClientRectangle.Contains(f.RectangleToClient(b.RectangleToScreen(b.ClientRectangle))), b.Name)
+        Next
+    End Sub
+
     <Fact>
     Public Sub ResetExpandOnTopAndAbout()
         Using f As New MainFrm
@@ -109,8 +124,10 @@ Public Class JumpAddressCalculatorTests
 
             f.BelowExpandbut.PerformClick()
             Assert.Equal(New Size(378, 510), f.Size)
+            AssertInside(f, f.RightExpandBut, f.ToDecBut, f.CpyCon, f.ClearNoteBut)
             f.RightExpandBut.PerformClick()
             Assert.Equal(New Size(750, 175), f.Size)
+            AssertInside(f, f.RightExpandBut, f.HEXToStrBut, f.CpyHEXToStr)
             f.RightExpandBut.PerformClick()
             Assert.Equal(New Size(378, 175), f.Size)
 
