@@ -282,6 +282,11 @@ Public Class LngLstForm
     Private Sub lvLst_LNG_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles lvLst_LNG.ItemChecked
         Dim xnd As XmlNode = CType(e.Item.Tag, XmlNode)
         Dim strID As String = xnd.Attributes("Id").Value
+        ' Mono's ListView ignores ItemCheck's NewValue, so the refused tick is taken back here.
+        If e.Item.Checked AndAlso (IsNothing(strID) OrElse strID.Length = 0 OrElse strID.Equals("0")) Then
+            e.Item.Checked = False
+            Return
+        End If
         Dim nID As Integer = 0
         Integer.TryParse(strID, nID)
 
@@ -316,6 +321,10 @@ Public Class LngLstForm
     Private Sub lvLst_T9_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles lvLst_T9.ItemChecked
         Dim xnd As XmlNode = CType(e.Item.Tag, XmlNode)
         Dim strID As String = xnd.Attributes("Id").Value
+        If e.Item.Checked AndAlso (IsNothing(strID) OrElse strID.Length = 0 OrElse strID.Equals("0")) Then
+            e.Item.Checked = False
+            Return
+        End If
         Dim nID As Integer = 0
         Integer.TryParse(strID, nID)
 

@@ -54,6 +54,11 @@ Public Class LngLstTests
 
                          Row(f.lvLst_LNG, "fr").Checked = True
                          Assert.Equal("4", f.tbLngCount.Text)
+                         ' Id 0 cannot be ticked in either list.
+                         Row(f.lvLst_LNG, "xx").Checked = True
+                         Row(f.lvLst_T9, "xx").Checked = True
+                         Assert.False(Row(f.lvLst_LNG, "xx").Checked Or Row(f.lvLst_T9, "xx").Checked)
+                         Assert.Equal({"4", "1 9 42 3 ", "1", "2 "}, {f.tbLngCount.Text, f.tbidLNG.Text, f.tbT9Count.Text, f.tbidT9.Text})
                          Answer(Sub() f.btnSave.PerformClick(), Click(DialogResult.OK))
                      End Sub)
         Dim data() As Byte = File.ReadAllBytes(lst)
