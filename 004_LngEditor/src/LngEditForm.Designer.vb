@@ -478,6 +478,8 @@ Partial Class LngEditForm
         'ToolTip1
         '
         Me.ToolTip1.AutomaticDelay = 0
+        ' AutomaticDelay = 0 makes AutoPopDelay 0 too, which Mono's tooltip timer refuses as an interval.
+        Me.ToolTip1.AutoPopDelay = 5000
         Me.ToolTip1.ShowAlways = True
         Me.ToolTip1.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
         Me.ToolTip1.UseAnimation = False
@@ -486,6 +488,7 @@ Partial Class LngEditForm
         'ToolTip2
         '
         Me.ToolTip2.AutomaticDelay = 0
+        Me.ToolTip2.AutoPopDelay = 5000
         Me.ToolTip2.ShowAlways = True
         Me.ToolTip2.ToolTipIcon = System.Windows.Forms.ToolTipIcon.Info
         Me.ToolTip2.UseAnimation = False

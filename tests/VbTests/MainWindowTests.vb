@@ -22,6 +22,18 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ButtonTooltipShowsAndHides()
+        Using main As LngEditForm = MainWindowWith(CopyOfSample())
+            ' The pointer comes onto the button, then rests there past the tooltip's delays.
+            CallPrivate(main.btnLNGo, "OnMouseEnter", EventArgs.Empty)
+            Dim until As Date = Date.Now.AddMilliseconds(main.ToolTip2.AutoPopDelay + 500)
+            Do While Date.Now < until
+                Application.DoEvents()
+            Loop
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EditedTextIsAppliedAndInvalidCharsRefused()
         Using main As LngEditForm = MainWindowWith(CopyOfSample())
             CallPrivate(main, "SelectLineNum", "3")
