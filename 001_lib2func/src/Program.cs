@@ -91,6 +91,7 @@ namespace lib2func
                     return;
                 }
             }
+            sr.Close();
 
             // （2）保存结果
             StreamWriter sw = new StreamWriter(Path.ChangeExtension(args[0], ".asm"));
