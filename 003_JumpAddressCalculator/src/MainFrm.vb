@@ -227,9 +227,9 @@ Public Class MainFrm
             End If
             If Len(str) <> 0 Then
                 For index = 1 To Len(str)
-                    ' Hex does not pad, so character codes below 16 give a single digit. Example:
-                    ' "AB" gives " 41 42".
-                    TempResHex = TempResHex & delim & Hex(Asc(Mid(str, index, 1)))
+                    ' Hex does not pad, so codes below 16 are padded to two digits. Example:
+                    ' "AB" & vbTab gives " 41 42 09".
+                    TempResHex = TempResHex & delim & Hex(Asc(Mid(str, index, 1))).PadLeft(2, "0"c)
                 Next
                 strtohex = TempResHex
             End If
@@ -237,8 +237,8 @@ Public Class MainFrm
     End Function
     ''' <summary>
     ''' Skips spaces and reads two digits at a time. Pairs equal to "00" are dropped. Example: "41
-    ''' 00 42" gives "AB". Empty input returns Nothing, which the callers' Trim turns into an empty
-    ''' string.
+    ''' 00 42" gives "AB". Empty input, or a pair that is not hex, returns Nothing, which the
+    ''' callers' Trim turns into an empty string; check shows its message for the pair.
     ''' </summary>
     Private Function hextostr(ByVal hexval As String) As String
         If Len(hexval) <> 0 Then
@@ -251,6 +251,7 @@ Public Class MainFrm
                 If tempchr <> " " Then
                     tempchr = Mid(hexval, index, 2)
                     If tempchr <> "00" Then
+                        If Not check(tempchr) Then Exit Function
                         tempstr = tempstr & Chr(Convert.ToInt64(tempchr, 16))
                         index = index + 2
                     Else

@@ -55,10 +55,16 @@ Public Class JumpAddressCalculatorTests
 
             f.StrTXT.Text = "AB" & vbTab
             f.StrToHEXbut.PerformClick()
-            Assert.Equal("41 42 9", f.HEXTXT.Text)
+            Assert.Equal("41 42 09", f.HEXTXT.Text)
             f.DelChckBox.Checked = False
             f.StrToHEXbut.PerformClick()
-            Assert.Equal("41429", f.HEXTXT.Text)
+            Assert.Equal("414209", f.HEXTXT.Text)
+            f.HEXToStrBut.PerformClick()
+            Assert.Equal("AB" & vbTab, f.StrTXT.Text)
+            ' Text that is not hex is refused with a message.
+            f.HEXTXT.Text = "41 4G"
+            Answer(Sub() f.HEXToStrBut.PerformClick(), Click(DialogResult.OK))
+            Assert.Equal("", f.StrTXT.Text)
             f.HEXTXT.Text = "41 00 42"
             f.HEXToStrBut.PerformClick()
             Assert.Equal("AB", f.StrTXT.Text)
