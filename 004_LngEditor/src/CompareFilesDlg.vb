@@ -161,6 +161,8 @@ Public Class CompareFilesDlg
                 arrCharBlocksLastIndexes.Add(value_)
             Next
         Else
+            bR.Close()
+            fs.Close()
             MsgBox("Wrong format or error. Block Size must MOD 4")
             Exit Sub
         End If

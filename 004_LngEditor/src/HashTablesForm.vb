@@ -836,7 +836,7 @@ Public Class HashTablesForm
 
                 End If
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Hash")
             End Try
         Else
             dInfo.Create()
@@ -997,6 +997,8 @@ Public Class HashTablesForm
                     Dim sSepMask(0 To 0) As Char
                     sSepMask(0) = ";"
                     sSepList = sString.Split(sSepMask)
+                    ' A line with fewer than three fields is skipped.
+                    If sSepList.Length < 3 Then Continue While
 
                     Dim ValHash As String = sSepList(0)
                     ' "0x2A4025" becomes "2A4025". Matching against the document is exact text, so

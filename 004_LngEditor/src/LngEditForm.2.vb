@@ -378,8 +378,11 @@ Partial Public Class LngEditForm
             MsgBox("File is locked by enather process", vbExclamation)
             Return
         End Try
-        SaveBin(fs)
-        fs.Close()
+        Try
+            SaveBin(fs)
+        Finally
+            fs.Close()
+        End Try
 
         tsPB.Value = 0
         MsgBox("保存文件", vbInformation, "语言包编辑器_青石工作室")

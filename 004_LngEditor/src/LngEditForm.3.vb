@@ -130,6 +130,8 @@ Partial Public Class LngEditForm
                 arrCharBlocksLastIndexes.Add(n)
             Next
         Else
+            br.Close()
+            fs.Close()
             MsgBox("Wrong format or error. Block Size must MOD 4")
             Exit Sub
         End If
@@ -625,12 +627,14 @@ Partial Public Class LngEditForm
         ChangePropertiesDlg.LabelPos = saBitPos
         ChangePropertiesDlg.ShowDialog()
         clh.sLanguage = ChangePropertiesDlg.LngHeader.sLanguage
+        ChangePropertiesDlg.Dispose()
         Me.Text = "语言包编辑器_示例汉化: " & clh.sLanguage
     End Sub
     Private Sub InfoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfoToolStripMenuItem.Click
         Dim InfoD As New InfoDlg
         InfoD.Font = Me.Font
         InfoD.ShowDialog()
+        InfoD.Dispose()
     End Sub
 
     Private Sub btnLNGoclc()

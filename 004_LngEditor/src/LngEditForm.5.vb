@@ -336,6 +336,7 @@ Partial Public Class LngEditForm
             regKey.SetValue("chNotControl", chNotControl.Checked)
             regKey.SetValue("cbShowToolTipChecked", cbShowToolTip.Checked)
             regKey.SetValue("chbInHexChecked", chbInHex.Checked)
+            regKey.Close()
         End If
     End Sub
 
@@ -355,6 +356,7 @@ Partial Public Class LngEditForm
             ' Setting this box raises CheckedChanged, which redraws the label numbers in the
             ' loaded base.
             chbInHex.Checked = CBool(regKey.GetValue("chbInHexChecked"))
+            regKey.Close()
         End If
     End Sub
 
@@ -391,8 +393,8 @@ Partial Public Class LngEditForm
         Dim arDat As New ArrayList
         Dim br As New IO.BinaryReader(fs, System.Text.Encoding.Unicode)
         ' Each record is 28 bytes long: 20 bytes for ten UTF-16 chars and 8 bytes for two Int32
-        ' values.
-        While fs.Position < fi.Length
+        ' values. Bytes after the last whole record are not read.
+        While fs.Position + 28 <= fi.Length
             Dim drow As New darRow
             drow.ch = br.ReadChars(10)
             drow.int1 = br.ReadInt32

@@ -104,6 +104,8 @@ Public Class SpecialDlg
                 lvChars.Items.Clear()
                 For i As Integer = 0 To saData.Count - 1
                     Application.DoEvents()
+                    ' Another block chosen during DoEvents has listed itself, so this one stops.
+                    If lvCharsBlock.SelectedItems.Count = 0 OrElse lvCharsBlock.SelectedItems(0).Tag IsNot saData Then Exit For
                     Dim chi As LngEditForm.ChInfo = CType(saData.Item(i), LngEditForm.ChInfo)
                     Dim lvItem As ListViewItem = lvChars.Items.Add(i)
                     ' Entries with bHasSub show "null" and get no code column.

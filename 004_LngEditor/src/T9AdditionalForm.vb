@@ -114,7 +114,8 @@ Public Class T9AdditionalForm
             Dim GrowBy As Integer = NewSize - AllSize
 
             ' VB "/" gives a Double that rounds to even on conversion. For example, GrowBy 1005
-            ' gives 100, and the last block takes the remaining 5.
+            ' gives 100, and the last block takes the remaining 5; GrowBy 1006 gives 101, and the
+            ' last block gives back the extra 4.
             Dim decimalGrow As Integer = GrowBy / 10
             For ia As Integer = 0 To Me.BodyBytes.Count - 1
                 Dim arr() As Byte = Me.BodyBytes(ia)
@@ -126,6 +127,9 @@ Public Class T9AdditionalForm
                 If ia = Me.BodyBytes.Count - 1 Then
                     If (decimalGrow * 10) < GrowBy Then
                         NewLen += GrowBy - decimalGrow * 10
+                    End If
+                    If (decimalGrow * 10) > GrowBy Then
+                        NewLen -= decimalGrow * 10 - GrowBy
                     End If
                 End If
                 ' The new block is all zeros and nothing from the old array is copied into it.
