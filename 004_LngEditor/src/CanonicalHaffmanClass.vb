@@ -264,6 +264,8 @@ Public Class CanonicalHaffmanClass
   ''' lengths carry over from the Huffman codes.
   ''' </summary>
   Public Sub transformStandartToCanonicalTree()
+    ' An empty list leaves no codes, and the tree keeps only ROOT.
+    If String.IsNullOrEmpty(strarr) Then Return
     Dim count As Integer = 0
     Dim toReturn As New List(Of String)
     Dim incList As New List(Of String)

@@ -94,9 +94,11 @@ Public Class DesDlg
                     ' collection is never changed while it is being walked.
                     childList.Add(xnode.Clone)
                 Next
-                root.RemoveAll()
+                ' Sorted before the children are removed, so a node the sort cannot compare leaves
+                ' the document as it was; the root keeps its attributes.
                 Dim mySort As New mySortClass
                 childList.Sort(mySort)
+                root.InnerXml = ""
                 For idx As Integer = 0 To childList.Count - 1
                     Dim xnode_set As XmlNode = childList.Item(idx)
                     root.AppendChild(xnode_set)

@@ -227,6 +227,10 @@ Public Class DescriptionsDlg
                     ' save at 614 sorts the combined set again.
                     ReorderXml(xmldocsource)
                     Dim xmlnodesourcestrings As XmlNode = xmldocsource("字串")
+                    If IsNothing(xmlnodesourcestrings) Then
+                        MsgBox("No descriptions in " & fiSource.Name, MsgBoxStyle.Exclamation)
+                        Exit For
+                    End If
 
 
                     'cycle through oldstrings and compare with sourcestrings
@@ -295,9 +299,9 @@ Public Class DescriptionsDlg
                 Dim di As New DirectoryInfo(strDesFp)
                 If Not di.Exists Then di.Create()
                 strDesFp = strDesFp & "\" & fiSource.Name
-                ' CopyTo without overwrite throws if the Descriptions folder already holds a file
-                ' of that name, for example one skipped at load because it lacked the 字串 root.
-                fiSource = fiSource.CopyTo(strDesFp)
+                ' Overwrites a file of that name that the list does not show, for example one
+                ' skipped at load because it lacked the 字串 root.
+                fiSource = fiSource.CopyTo(strDesFp, True)
 
                 'add file to listview
                 Dim lvi As ListViewItem = lvLangDesFiles.Items.Add(fiSource.Name.Replace(fiSource.Extension, ""))
@@ -499,11 +503,12 @@ Public Class DescriptionsDlg
                 For Each xmlnodeString As XmlNode In xmlnodeoldstrings.ChildNodes
                     ar.Add(xmlnodeString)
                 Next
-                ' The sorted nodes are appended back, so the file is saved in ID order.
-                xmlnodeoldstrings.RemoveAll()
-
+                ' Sorted before the children are removed, so a node the sort cannot compare leaves
+                ' the document as it was. The sorted nodes are appended back, so the file is saved
+                ' in ID order, and the root keeps its attributes.
                 Dim objID As New mySortClass()
                 ar.Sort(objID)
+                xmlnodeoldstrings.InnerXml = ""
                 For i As Integer = 0 To ar.Count - 1
                     Dim xmlnodeString As XmlNode = ar.Item(i)
                     xmlnodeoldstrings.AppendChild(xmlnodeString)
@@ -682,7 +687,7 @@ Public Class DescriptionsDlg
                 If Not IsNothing(LanguageEdition) Then
                     ' Jumping is only offered when the chosen file belongs to the pack currently
                     ' open, because the ID refers to that pack's strings.
-                    If lvLangDesFiles.SelectedItems(0).SubItems(0).Text.Equals(LanguageEdition) Then
+                    If lvLangDesFiles.SelectedItems.Count > 0 AndAlso lvLangDesFiles.SelectedItems(0).SubItems(0).Text.Equals(LanguageEdition) Then
                         bIsSel = True
                     End If
                 End If

@@ -741,8 +741,7 @@ Public Class HashTablesForm
     End Sub
 
     ''' <summary>
-    ''' Fills the list from an XML table alone. The document is always read from the Hash folder by
-    ''' table type, while the chosen path only sets where Save writes.
+    ''' Fills the list from an XML table alone: the chosen file, which Save writes back.
     ''' </summary>
     Public Sub LoadXmlFile(ByVal sPathToFile As String, ByVal ft As enHashType)
         btnSave.Enabled = False
@@ -796,7 +795,7 @@ Public Class HashTablesForm
             Dim fInfo2 As New FileInfo(sName)
             Try
                 Dim xDoc As New XmlDocument()
-                xDoc.Load(fInfo2.FullName)
+                xDoc.Load(fInfo.FullName)
                 lvHash.Tag = xDoc
 
 
@@ -846,7 +845,8 @@ Public Class HashTablesForm
     ''' <summary>
     ''' Runs on every keystroke and on Validated. It writes the known name into the selected row and
     ''' its linked Item. A row with no linked Item gets a new Item appended to the document, built
-    ''' from the row's columns. With nothing selected, the lookup throws and nothing changes.
+    ''' from the row's columns, and linked to it. With nothing selected, the lookup throws and
+    ''' nothing changes.
     ''' </summary>
     Private Sub tbDispKnownId_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbDispKnownId.TextChanged, tbDispKnownId.Validated
         Dim sVal As String = tbDispKnownId.Text
@@ -873,6 +873,7 @@ Public Class HashTablesForm
                     itemNode.Attributes.Append(attrKnownID)
                     itemNode = xRoot.AppendChild(itemNode)
                     itemNode.InnerText = lvi.SubItems(5).Text
+                    lvi.SubItems(2).Tag = itemNode
                 End If
             End If
         Catch ex As Exception
@@ -909,6 +910,7 @@ Public Class HashTablesForm
                     itemNode.Attributes.Append(attrKnownID)
                     itemNode = xRoot.AppendChild(itemNode)
                     itemNode.InnerText = lvi.SubItems(5).Text
+                    lvi.SubItems(2).Tag = itemNode
                 End If
             End If
 

@@ -41,7 +41,7 @@ Partial Public Class LngEditForm
             ' earlier backup with the same name is overwritten.
             Dim fi As New FileInfo(sFileName)
             Dim extension As String = fi.Extension
-            Dim strFileNameR As String = fi.Name.Replace(fi.Extension, "")
+            Dim strFileNameR As String = Path.GetFileNameWithoutExtension(fi.Name)
             Dim sD As String = DateTime.Now.ToString("_ddMMyy_HHmmss")
             strFileNameR = strFileNameR + sD + ".bak"
             fi.CopyTo(sFileName.Replace(fi.Name, strFileNameR), True)
@@ -272,11 +272,11 @@ Partial Public Class LngEditForm
             Dim nBlockLen As Short
             If arrCharBlocksLastIndexes(row) = 0 Then
                 nBlockLen = 0
-                nOffset = 0
             Else
                 nBlockLen = arrCharBlocksLastIndexes(row)
             End If
-            bw.Write(nOffset)
+            ' An empty zone writes offset 0 and keeps the running offset for the zones after it.
+            bw.Write(If(nBlockLen = 0, 0S, nOffset))
             bw.Write(nBlockLen)
             If arrCharBlocksLastIndexes(row) > 0 Then
                 ' A zone's entries take (last index + 1) * 2 bytes. A last index of 4 moves the

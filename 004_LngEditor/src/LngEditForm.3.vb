@@ -43,7 +43,7 @@ Partial Public Class LngEditForm
         lvFind.Items.Clear()
 
         Dim fi As New System.IO.FileInfo(sPathToFile)
-        sFileNameShort = fi.Name.Replace(fi.Extension, "")
+        sFileNameShort = Path.GetFileNameWithoutExtension(fi.Name)
         Dim nFileLenIn As Integer = CType(fi.Length, Integer)
 
         Dim fs As System.IO.FileStream
@@ -436,9 +436,9 @@ Partial Public Class LngEditForm
         desPath &= "\Descriptions\" & SarrText(0) & ".xml"
 
         Try
-            Dim desFile As New System.IO.FileInfo(desPath)
             ' Set empty all descriptions
             lvLabels.BeginUpdate()
+            Dim desFile As New System.IO.FileInfo(desPath)
             If desFile.Exists Then
                 For Each lvi As ListViewItem In lvLabels.Items
                     Application.DoEvents()
@@ -480,6 +480,8 @@ Partial Public Class LngEditForm
             End If
             lvLabels.EndUpdate()
         Catch ex As Exception
+            lvLabels.EndUpdate()
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "语言包编辑器_示例汉化")
             Exit Sub
         End Try
     End Sub

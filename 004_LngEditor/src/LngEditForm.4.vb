@@ -219,6 +219,8 @@ Partial Public Class LngEditForm
     End Sub
 
     Private Sub Applay()
+        ' A click on the list's empty part leaves no label selected.
+        If lvLabels.SelectedItems.Count = 0 Then Exit Sub
         Dim orig_Text As String = lvLabels.SelectedItems(0).SubItems(1).Text
         Dim check_id As Integer
         ' The changed mark is set only when the text differs, but the text is written back either
@@ -351,8 +353,9 @@ Partial Public Class LngEditForm
                 ' without case.
                 new_str = Replace(orig_str, rtReplaceWhat.Text, rtReplaceWith.Text, 1, -1, CompareMethod.Text)
             End If
-            ' Only strings that actually changed are counted, marked and written to SarrText.
-            If Not new_str.Equals(orig_str) Then
+            ' Only strings that actually changed are counted, marked and written to SarrText. The
+            ' text compare takes the Nothing that Replace returns for an empty string as "".
+            If new_str <> orig_str Then
                 counter += 1
                 lvLabels.Items(i).SubItems(1).Text = new_str
                 lvLabels.Items(i).ImageIndex = 0

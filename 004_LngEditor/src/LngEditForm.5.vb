@@ -145,6 +145,8 @@ Partial Public Class LngEditForm
             Me.lvLabels.SelectedItems(0).EnsureVisible()
         Catch ex As Exception
         End Try
+        ' A click on the list's empty part leaves no label selected.
+        If Me.lvLabels.SelectedIndices.Count = 0 Then Exit Sub
         Dim index As Integer = Me.lvLabels.SelectedIndices(0)
 
         'If the selected line is in desription 
@@ -192,10 +194,13 @@ Partial Public Class LngEditForm
         Catch ex As Exception
         End Try
 
+        ' A click on the list's empty part leaves no label selected.
+        If Me.lvLabels.SelectedIndices.Count = 0 Then Exit Sub
         Dim current As Integer = Me.lvLabels.SelectedIndices(0)
         Dim lviCurrent As ListViewItem = Me.lvLabels.Items(current)
 
         Dim nextIndex As Integer = current - 1
+        If nextIndex < 0 Then Exit Sub
         Dim lviNext As ListViewItem = Me.lvLabels.Items(nextIndex)
 
         Dim s1 As String = Me.SarrText.Item(current)
@@ -225,10 +230,13 @@ Partial Public Class LngEditForm
         Catch ex As Exception
         End Try
 
+        ' A click on the list's empty part leaves no label selected.
+        If Me.lvLabels.SelectedIndices.Count = 0 Then Exit Sub
         Dim current As Integer = Me.lvLabels.SelectedIndices(0)
         Dim lviCurrent As ListViewItem = Me.lvLabels.Items(current)
 
         Dim nextIndex As Integer = current + 1
+        If nextIndex >= Me.lvLabels.Items.Count Then Exit Sub
         Dim lviNext As ListViewItem = Me.lvLabels.Items(nextIndex)
 
         Dim s1 As String = Me.SarrText.Item(current)

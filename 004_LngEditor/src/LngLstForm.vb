@@ -29,6 +29,20 @@ Public Class LngLstForm
     ''' document.
     ''' </summary>
     Private xmd As XmlDocument = New XmlDocument
+    ''' <summary>
+    ''' The arLng and arT9 positions of the selected row's ticked entries, found when its Id edit
+    ''' begins: values typed on the way may equal another row's Id. -1 until then, and again after
+    ''' a new selection or a tick, which moves the positions.
+    ''' </summary>
+    Private nIdEdLng As Integer = -1
+    Private nIdEdT9 As Integer = -1
+
+    Private Shared Function IndexOfId(ByVal ar As ArrayList, ByVal strId As String) As Integer
+        For i As Integer = 0 To ar.Count - 1
+            If ar(i).ToString.Equals(strId) Then Return i
+        Next
+        Return -1
+    End Function
 
     Private Sub LngLstForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim strPathToXml As String = Application.StartupPath
@@ -211,10 +225,23 @@ Public Class LngLstForm
 
             End Try
 
+            ' A ticked row's entry in arLng or arT9 follows its Id, so unticking it later removes
+            ' it.
+            Dim strOld As String = CType(Me.lvLst_LNG.SelectedItems.Item(0).Tag, XmlNode).Attributes("Id").Value
+            If IsNothing(Me.LngLst) = False AndAlso Not strOld.Equals(CStr(nId)) Then
+                If Me.lvLst_LNG.SelectedItems.Item(0).Checked Then
+                    If nIdEdLng < 0 Then nIdEdLng = IndexOfId(LngLst.arLng, strOld)
+                    If nIdEdLng >= 0 Then LngLst.arLng(nIdEdLng) = nId
+                End If
+                If IsNothing(l_t9) = False AndAlso l_t9.Checked Then
+                    If nIdEdT9 < 0 Then nIdEdT9 = IndexOfId(LngLst.arT9, strOld)
+                    If nIdEdT9 >= 0 Then LngLst.arT9(nIdEdT9) = nId
+                End If
+            End If
             ' Text that is not a number is stored as 0, after which ItemCheck refuses to tick the
-            ' row. arLng is not changed here, so a ticked row keeps its old ID in the list until
-            ' it is re-ticked.
+            ' row.
             CType(Me.lvLst_LNG.SelectedItems.Item(0).Tag, XmlNode).Attributes("Id").Value = CStr(nId)
+            If IsNothing(Me.LngLst) = False Then RefreshData()
 
         Catch ex As Exception
 
@@ -280,6 +307,8 @@ Public Class LngLstForm
     End Sub
 
     Private Sub lvLst_LNG_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles lvLst_LNG.ItemChecked
+        nIdEdLng = -1
+        nIdEdT9 = -1
         Dim xnd As XmlNode = CType(e.Item.Tag, XmlNode)
         Dim strID As String = xnd.Attributes("Id").Value
         ' Mono's ListView ignores ItemCheck's NewValue, so the refused tick is taken back here.
@@ -319,6 +348,8 @@ Public Class LngLstForm
     End Sub
 
     Private Sub lvLst_T9_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles lvLst_T9.ItemChecked
+        nIdEdLng = -1
+        nIdEdT9 = -1
         Dim xnd As XmlNode = CType(e.Item.Tag, XmlNode)
         Dim strID As String = xnd.Attributes("Id").Value
         If e.Item.Checked AndAlso (IsNothing(strID) OrElse strID.Length = 0 OrElse strID.Equals("0")) Then
@@ -355,6 +386,8 @@ Public Class LngLstForm
     End Sub
 
     Private Sub lvLst_LNG_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvLst_LNG.SelectedIndexChanged
+        nIdEdLng = -1
+        nIdEdT9 = -1
         Try
             Dim lvi As ListViewItem = Me.lvLst_LNG.SelectedItems.Item(0)
             Try
@@ -402,40 +435,42 @@ Public Class LngLstForm
             Exit Sub
         End Try
         Dim br As BinaryWriter = New BinaryWriter(lngStream, System.Text.Encoding.Unicode)
+        Try
+            br.Write(LngLst.bt1)
+            br.Write(LngLst.TextPackVersion)
+            br.Write(LngLst.nCountLanguages)
+            br.Write(LngLst.nCountT9)
 
-        br.Write(LngLst.bt1)
-        br.Write(LngLst.TextPackVersion)
-        br.Write(LngLst.nCountLanguages)
-        br.Write(LngLst.nCountT9)
+            ' The loop count comes from nCountLanguages, not arLng.Count. RefreshData keeps the two in
+            ' step after each tick. CByte throws on an ID above 255 or below 0.
+            For i As Integer = 0 To LngLst.nCountLanguages - 1
+                Dim b As Byte = CByte(LngLst.arLng(i))
+                br.Write(b)
+            Next
 
-        ' The loop count comes from nCountLanguages, not arLng.Count. RefreshData keeps the two in
-        ' step after each tick. CByte throws on an ID above 255 or below 0.
-        For i As Integer = 0 To LngLst.nCountLanguages - 1
-            Dim b As Byte = CByte(LngLst.arLng(i))
-            br.Write(b)
-        Next
+            ' Zero-fills after the language IDs so the T9 block starts at offset 63. For example, a
+            ' 4-byte header plus 3 IDs ends at 7, so 56 zero bytes follow.
+            While (lngStream.Position < 63)
+                Dim b6 As Byte = 0
+                br.Write(b6)
+            End While
+            ' Language IDs must end before offset 63. This seek puts the T9 block at offset 63 whether
+            ' or not the padding loop ran, so any language bytes past 62 are overwritten.
+            br.Seek(63, SeekOrigin.Begin)
+            For i As Integer = 0 To LngLst.nCountT9 - 1
+                Dim b As Byte = CByte(LngLst.arT9(i))
+                br.Write(b)
+            Next
 
-        ' Zero-fills after the language IDs so the T9 block starts at offset 63. For example, a
-        ' 4-byte header plus 3 IDs ends at 7, so 56 zero bytes follow.
-        While (lngStream.Position < 63)
-            Dim b6 As Byte = 0
-            br.Write(b6)
-        End While
-        ' Language IDs must end before offset 63. This seek puts the T9 block at offset 63 whether
-        ' or not the padding loop ran, so any language bytes past 62 are overwritten.
-        br.Seek(63, SeekOrigin.Begin)
-        For i As Integer = 0 To LngLst.nCountT9 - 1
-            Dim b As Byte = CByte(LngLst.arT9(i))
-            br.Write(b)
-        Next
-
-        ' Zero-fills up to offset 112. If the T9 IDs already reach past 112, nothing is padded.
-        While (lngStream.Position < 112)
-            Dim b6 As Byte = 0
-            br.Write(b6)
-        End While
-        br.Close()
-        lngStream.Close()
+            ' Zero-fills up to offset 112. If the T9 IDs already reach past 112, nothing is padded.
+            While (lngStream.Position < 112)
+                Dim b6 As Byte = 0
+                br.Write(b6)
+            End While
+        Finally
+            br.Close()
+            lngStream.Close()
+        End Try
         MsgBox("保存文件", MsgBoxStyle.Information, "语言包编辑器")
     End Sub
 

@@ -98,7 +98,11 @@ Public Class T9AdditionalForm
     End Sub
 
     Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
-        Dim NewSize As Integer = Me.tbAllSize.Text
+        Dim NewSize As Integer
+        If Not Integer.TryParse(Me.tbAllSize.Text, NewSize) Then
+            MsgBox("All Size must be a number of bytes!", MsgBoxStyle.Exclamation, "T9 (WDB)")
+            Exit Sub
+        End If
         Dim FileSize As Integer = 58 + Me.AllChars.Length * 2
         FileSize += NewSize
         If FileSize > 65535 Then

@@ -55,4 +55,30 @@ Public Class ChangesAndDescriptionTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DescriptionFileWithACommentKeepsEverything()
+        Dim des As String = Path.Combine(Application.StartupPath, "Descriptions", "CB.xml")
+        Directory.CreateDirectory(Path.GetDirectoryName(des))
+        File.WriteAllText(des, "<字串 v=""1""><字串 ID=""3"">three</字串><!--c--><字串 ID=""5"">five</字串></字串>")
+        Try
+            ' The comment ends the listing of descriptions with a message, and the list draws again.
+            Dim main As LngEditForm = Nothing
+            Answer(Sub() main = MainWindowWith(CopyOfSample()), Click(DialogResult.OK))
+            Using main
+                Assert.False(CBool(GetPrivate(Labels(main), "updating")))
+                CallPrivate(main, "SelectLineNum", "3")
+                Answer(Sub() CallPrivate(main, "ShowDescription", Labels(main)),
+                       Sub(f)
+                           CType(f, DesDlg).Description = "three, changed"
+                           CType(f, DesDlg).OK_Button.PerformClick()
+                       End Sub)
+            End Using
+            Dim doc As New XmlDocument
+            doc.Load(des)
+            Assert.Equal("<字串 v=""1""><字串 ID=""3"">three, changed</字串><!--c--><字串 ID=""5"">five</字串></字串>", doc.OuterXml)
+        Finally
+            File.Delete(des)
+        End Try
+    End Sub
+
 End Class

@@ -56,15 +56,18 @@ Public Class LngDatT9Tests
             Assert.Equal("abc", t9.tbChars.Text)
             Assert.Equal({"1|20|5|2|ab c", "2|20|4|1|cab", "3|10|0|0|"}, Rows(t9.lvBlocks).Take(3).ToArray())
 
-            ' Apply, then Cancel: the sizes stay as they were.
+            ' A size that is not a number is refused; Apply, then Cancel: the sizes stay as they were.
             Answer(Sub() t9.btnBlocks.PerformClick(),
                        Sub(d)
                            Dim dlg As T9AdditionalForm = d
                            Assert.Equal("Words: 2" & vbCrLf & "Size: 20" & vbCrLf & "Fill: 5", dlg.Button1.Text)
+                           dlg.tbAllSize.Text = "3oo"
+                           dlg.btnApply.PerformClick()
                            dlg.tbAllSize.Text = "300"
                            dlg.btnApply.PerformClick()
                            dlg.Cancel_Button.PerformClick()
-                       End Sub)
+                       End Sub,
+                       Click(DialogResult.OK))
             Assert.Equal("1|20|5|2|ab c", Rows(t9.lvBlocks)(0))
 
             ' Apply, then OK: 180 more bytes, 18 for each block.

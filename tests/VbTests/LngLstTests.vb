@@ -69,6 +69,23 @@ Public Class LngLstTests
     End Sub
 
     <Fact>
+    Public Sub TickedRowsFollowTheirEditedId()
+        WithLst(MakeLst({1, 9}, {}), Sub(f)
+                                         Row(f.lvLst_LNG, "fr").Checked = True
+                                         Row(f.lvLst_T9, "fr").Checked = True
+                                         Row(f.lvLst_LNG, "fr").Selected = True
+                                         Application.DoEvents()
+                                         ' On the way to 12 the box holds 1, the Id of "en".
+                                         f.tbIdEd.Text = "1"
+                                         f.tbIdEd.Text = "12"
+                                         Assert.Equal({"1 9 12 ", "12 ", ""}, {f.tbidLNG.Text, f.tbidT9.Text, f.tbidLNG_Unk.Text})
+                                         Row(f.lvLst_LNG, "fr").Checked = False
+                                         Row(f.lvLst_T9, "fr").Checked = False
+                                         Assert.Equal({"1 9 ", ""}, {f.tbidLNG.Text, f.tbidT9.Text})
+                                     End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EditedNameAndIdAreWrittenToLngcodes()
         WithLst(MakeLst({1}, {}), Sub(f)
                                       Row(f.lvLst_LNG, "xx").Selected = True

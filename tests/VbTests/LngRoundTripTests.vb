@@ -9,6 +9,30 @@ Public Class LngRoundTripTests
         ' level 3, which holds "b".
         Dim texts() As String = {New String("a"c, 64) & New String("b"c, 16), String.Concat(Enumerable.Repeat("cdefghijklmn", 4))}
         Assert.Equal(texts, RoundTrip(texts))
+
+        ' Each zone's offset counts the chars of the zones before it, and an empty zone has 0.
+        Dim file As String = TempPath("uneven.lng")
+        Using f As LngEditForm = FormWithTexts(texts)
+            SaveBin(f, file)
+        End Using
+        Dim data() As Byte = IO.File.ReadAllBytes(file)
+        Dim offset As Integer = 0
+        For z As Integer = BitConverter.ToInt32(data, 17) To BitConverter.ToInt32(data, 21) - 1 Step 4
+            Dim last As Short = BitConverter.ToInt16(data, z + 2)
+            Assert.Equal(If(last = 0, 0, offset), BitConverter.ToInt16(data, z))
+            If last > 0 Then offset += (last + 1) * 2
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub NoTextsSave()
+        Dim file As String = TempPath("empty.lng")
+        Using f As LngEditForm = FormWithTexts()
+            SaveBin(f, file)
+        End Using
+        ' The header's last offset is the end of the file.
+        Dim data() As Byte = IO.File.ReadAllBytes(file)
+        Assert.Equal(data.Length, BitConverter.ToInt32(data, 29))
     End Sub
 
     <Fact>

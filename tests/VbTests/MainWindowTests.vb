@@ -82,11 +82,15 @@ Public Class MainWindowTests
             main.rtReplaceWith.Text = "a"
             Answer(Sub() main.btnReplace.PerformClick(), Click(DialogResult.OK))
             Assert.Equal({"CB", "an", "Opan fila", "Sava fila", "Exit", "Hallo, World!", "Yas", "No", "Cancal", "Halp", "About", "Sattings"}, TextsOf(main).Cast(Of String))
+            ' An empty text, as Load changes may leave, stays empty.
+            Labels(main).Items(7).SubItems(1).Text = ""
+            TextsOf(main)(7) = ""
             main.cbReplMC.Checked = False
             main.rtReplaceWhat.Text = "o"
             main.rtReplaceWith.Text = "i"
             Answer(Sub() main.btnReplace.PerformClick(), Click(DialogResult.OK))
             Assert.Equal("ipan fila", TextsOf(main)(2))
+            Assert.Equal("", TextsOf(main)(7))
             Assert.Equal("Abiut", Labels(main).Items(10).SubItems(1).Text)
         End Using
     End Sub
@@ -112,6 +116,19 @@ Public Class MainWindowTests
             Dim expected() As String = {"en", "CB", "Save file", "Open file", "Exit", "Hello, World!", "No", "Cancel", "Help", "About", "Settings", "Net"}
             Assert.Equal(expected, TextsOf(main).Cast(Of String))
 
+            ' Up on the first text and Down on the last move nothing; nor does any button once a
+            ' click on the list's empty part has left no text selected.
+            CallPrivate(main, "SelectLineNum", "1")
+            CallPrivate(main, "btnUP_Click", main.btnUP, EventArgs.Empty)
+            CallPrivate(main, "SelectLineNum", "12")
+            CallPrivate(main, "btnDown_Click", main.btnDown, EventArgs.Empty)
+            CallPrivate(main, "SelectLineNum", "5")
+            Labels(main).SelectedItems(0).Selected = False
+            For Each b As Button In {main.btnUP, main.btnDown, main.btnSet, main.btnDeleteLabel}
+                b.PerformClick()
+            Next
+            Assert.Equal(expected, TextsOf(main).Cast(Of String))
+
             ' The first click on a column sorts it in descending order.
             CallPrivate(main, "lvLabels_ColumnClick", Labels(main), New ColumnClickEventArgs(1))
             Assert.Equal(expected.OrderByDescending(Function(s) s, System.StringComparer.CurrentCulture), Labels(main).Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
@@ -119,6 +136,17 @@ Public Class MainWindowTests
             Answer(Sub() main.SaveToolStripMenuItem.PerformClick(), Click(DialogResult.OK))
             Assert.Equal(expected, Reopen(lng))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub SaveKeepsABackupOfAFileWithoutExtension()
+        Dim lng As String = Path.ChangeExtension(CopyOfSample(), Nothing)
+        File.Move(lng & ".lng", lng)
+        Using main As LngEditForm = MainWindowWith(lng)
+            Answer(Sub() main.SaveToolStripMenuItem.PerformClick(), Click(DialogResult.OK))
+        End Using
+        Assert.Single(Directory.GetFiles(Path.GetDirectoryName(lng), "sample_*.bak"))
+        Assert.Equal(Sample, Reopen(lng))
     End Sub
 
     <Fact>

@@ -66,6 +66,8 @@ Module Ui
                                    If seen.Contains(f) OrElse Not CBool(GetPrivate(f, "shown_raised")) Then Continue For
                                    seen.Add(f)
                                    Dim dialog As Form = f
+                                   ' Mono shows a file dialog again through the same form, which then counts as new.
+                                   AddHandler dialog.VisibleChanged, Sub() If Not dialog.Visible Then seen.Remove(dialog)
                                    Dim answer As Action(Of Form) = If(n < answers.Length, answers(n), Sub(d) Throw New Exception("Unexpected dialog: " & d.Text))
                                    n += 1
                                    ' Posted, not run here: an answer may open a dialog of its own, and the
