@@ -776,23 +776,19 @@ Public Class HashTablesForm
         sPath += "\Hash"
         Dim dInfo As New DirectoryInfo(sPath)
         If (dInfo.Exists()) Then
-            Dim sName As String
             Dim sNameFile As String = ""
             If (ft = enHashType.text) Then
                 sNameFile = "LabelsHash.xml"
-                sName = sPath + "\LabelsHash.xml"
 
                 ImportNewFromIconCVSToolStripMenuItem.Enabled = False
                 ImportNewFromTextCVSToolStripMenuItem.Enabled = True
             Else
                 sNameFile = "IconsHash.xml"
-                sName = sPath + "\IconsHash.xml"
 
                 ImportNewFromIconCVSToolStripMenuItem.Enabled = True
                 ImportNewFromTextCVSToolStripMenuItem.Enabled = False
             End If
 
-            Dim fInfo2 As New FileInfo(sName)
             Try
                 Dim xDoc As New XmlDocument()
                 xDoc.Load(fInfo.FullName)
