@@ -55,7 +55,7 @@ namespace lib2func
                         // hex digits throw here and end the run as a syntax error.
                         long dwAddr = long.Parse(libMatch.Groups[3].Value.Substring(6, 2)+ libMatch.Groups[3].Value.Substring(4, 2)+libMatch.Groups[3].Value.Substring(2, 2)+libMatch.Groups[3].Value.Substring(0,2),System.Globalization.NumberStyles.HexNumber);
                         var bytelength = libMatch.Groups[4].Value;
-                        var cmd18 = libMatch.Groups[5].Value;
+                        var functype = libMatch.Groups[5].Value;
                         var funcname = libMatch.Groups[6].Value;
                         var funcparam = libMatch.Groups[7].Value;
 
@@ -65,8 +65,7 @@ namespace lib2func
                         // base plus one, e.g. 0x1001 becomes "1000+1".
                         if (bytelength.StartsWith("8")) outaddr = string.Format("{0:X}", dwAddr);
                         else {
-                            var x = (int)(dwAddr % 2);
-                            if (x == 1) outaddr = string.Format("{0:X}+1", dwAddr-1);
+                            if (dwAddr % 2 == 1) outaddr = string.Format("{0:X}+1", dwAddr-1);
                             else outaddr = string.Format("{0:X}", dwAddr);
                         }
 
