@@ -113,16 +113,16 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub txtMO_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBaseAddress.GotFocus
+    Private Sub txtBaseAddress_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBaseAddress.GotFocus
         current_textbox = 1
     End Sub
-    Private Sub txtPE_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtHexEditorOffset.GotFocus
+    Private Sub txtHexEditorOffset_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtHexEditorOffset.GotFocus
         current_textbox = 2
     End Sub
-    Private Sub txtME_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFullOffset.GotFocus
+    Private Sub txtFullOffset_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFullOffset.GotFocus
         current_textbox = 3
     End Sub
-    Private Sub txtRME_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFullOffsetBS.GotFocus
+    Private Sub txtFullOffsetBS_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFullOffsetBS.GotFocus
         current_textbox = 4
     End Sub
 End Class
