@@ -1,5 +1,5 @@
 Public Class MainFrm
-    Private Sub Mainfrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MainFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         BaseAddrComBox.Items.Add("44000000")
         BaseAddrComBox.Items.Add("44020000")
         BaseAddrComBox.Items.Add("44140000")
@@ -35,11 +35,11 @@ Public Class MainFrm
         ' The last two hex digits decide the direction. A final byte of 44 or 45 is read as a
         ' byte-reversed absolute address, and anything else as an offset from the base.
         Dim tempaddr As String = Strings.Right(addr, 2)
-        Dim test As Long = Convert.ToInt64(tempaddr, 16)
+        Dim lastbyte As Long = Convert.ToInt64(tempaddr, 16)
         Dim y As Long
         Dim z As Long
         Dim result As String
-        If test = &H45 Or test = &H44 Then
+        If lastbyte = &H45 Or lastbyte = &H44 Then
             y = 7
             ' Walks the byte pairs from position 7 down to 1, so the byte order is reversed.
             ' Example: "10001444" becomes "44140010"; minus base 44140000 gives "10".
@@ -56,7 +56,7 @@ Public Class MainFrm
             y = Convert.ToInt64(AddrTXT.Text, 16)
             z = Convert.ToInt64(BaseAddrComBox.Text, 16)
             ' Example: offset "10" plus base 44140000 gives "44140010".
-            addr = Convert.ToString(Hex(y + z))
+            addr = Hex(y + z)
             y = 1
             ' Prepending each pair reverses the byte order, so "44140010" becomes "10001444".
             Do
@@ -70,7 +70,7 @@ Public Class MainFrm
             My.Computer.Clipboard.SetText(ResTXT.Text)
         End If
     End Sub
-    Private Sub AlwaysOnTop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlwaysOnTop.CheckedChanged
+    Private Sub AlwaysOnTop_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlwaysOnTop.CheckedChanged
         Me.TopMost = AlwaysOnTop.Checked
     End Sub
     Private Sub BelowExpandbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BelowExpandbut.Click
@@ -277,7 +277,7 @@ Public Class MainFrm
         End If
     End Sub
     ''' <summary>
-    ''' Copies HEXTXT, the box beside this button, even though the name says otherwise.
+    ''' Copies HEXTXT, the box beside this button.
     ''' </summary>
     Private Sub CpyHEXToStr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CpyHEXToStr.Click
         If Len(HEXTXT.Text) <> 0 Then
