@@ -1,4 +1,4 @@
-Imports System.io
+Imports System.IO
 Imports System.Text
 Partial Public Class LngEditForm
     Inherits System.Windows.Forms.Form
@@ -79,9 +79,7 @@ Partial Public Class LngEditForm
             AddChars = Nothing
             arrCharBlocksLastIndexes.Clear()
             nChBlockCount = 0
-            Dim BlockIndex As Integer = 1
 
-            Dim have_sub As Boolean = False
             Dim block As CharAndBitsCode
             ' The last result entry's block number is taken as the zone count, so res must end
             ' with the highest-numbered block.
@@ -128,13 +126,13 @@ Partial Public Class LngEditForm
         For row = 0 To clh.numVisibleLabels - 2
             Dim label As String = SarrText(row)
             Dim haffmans As String = ""
-            For Each word As Char In label
-                For nblober = 0 To nChBlockCount - 1
-                    For charindex = 0 To bloks(nblober).Count - 1
-                        Dim ci As ChInfo = bloks(nblober)(charindex)
+            For Each ch As Char In label
+                For numblock = 0 To nChBlockCount - 1
+                    For charindex = 0 To bloks(numblock).Count - 1
+                        Dim ci As ChInfo = bloks(numblock)(charindex)
                         ' A character with no code adds no bits, but it still counts in the label
                         ' length stored below.
-                        If Not ci.bHasSub AndAlso ci.ch = word Then
+                        If Not ci.bHasSub AndAlso ci.ch = ch Then
                             haffmans = haffmans + ci.code
                         End If
                     Next
@@ -144,8 +142,8 @@ Partial Public Class LngEditForm
             ' get offsets 0 and 5, and the next one gets 12.
             labelLengthList.Add(label.Length)
             charTextOFFSETList.Add(TextOFFSET)
-            For index_13 As Integer = 0 To haffmans.Length - 1
-                If haffmans(index_13) = "0" Then
+            For bitIndex As Integer = 0 To haffmans.Length - 1
+                If haffmans(bitIndex) = "0" Then
                     CharBlockList.Add(False)
                 Else
                     CharBlockList.Add(True)
@@ -166,14 +164,14 @@ Partial Public Class LngEditForm
 
         ' The Double quotient is rounded to Integer, so the one spare bit is dropped: 17 / 8 gives
         ' 2.
-        Dim e As Integer = bitscol.Length / 8
+        Dim nBytes As Integer = bitscol.Length / 8
         nByteBitsLenBufer = 0
         bitsByte = New BitArray(8)
         Try
-            For Index_22 As Integer = 0 To 8 * e - 1
+            For bitIndex As Integer = 0 To 8 * nBytes - 1
 
                 Try
-                    bitsByte(nByteBitsLenBufer) = bitscol(Index_22)
+                    bitsByte(nByteBitsLenBufer) = bitscol(bitIndex)
                 Catch ex As Exception
                     bitsByte(nByteBitsLenBufer) = False
                 End Try
@@ -181,8 +179,8 @@ Partial Public Class LngEditForm
                 ' Each group of 8 bits is reversed, so the first code bit becomes the most
                 ' significant bit of its byte. Bits 1,0,0,0,0,0,0,0 give &H80.
                 If nByteBitsLenBufer = 7 Then
-                    For index_11 As Integer = Index_22 - 7 To Index_22
-                        bitscol(index_11) = bitsByte(Index_22 - index_11)
+                    For byteBitIndex As Integer = bitIndex - 7 To bitIndex
+                        bitscol(byteBitIndex) = bitsByte(bitIndex - byteBitIndex)
                     Next
                     nByteBitsLenBufer = 0
                 Else
@@ -192,13 +190,13 @@ Partial Public Class LngEditForm
         Catch ex As Exception
 
         End Try
-        ReDim bytesByte(e - 1)
-        ' When a spare bit is left, e bytes are too few and CopyTo throws. The retry uses e + 1
-        ' bytes.
+        ReDim bytesByte(nBytes - 1)
+        ' When a spare bit is left, nBytes bytes are too few and CopyTo throws. The retry uses
+        ' nBytes + 1 bytes.
         Try
             bitscol.CopyTo(bytesByte, 0)
         Catch ex As Exception
-            ReDim bytesByte(e)
+            ReDim bytesByte(nBytes)
             bitscol.CopyTo(bytesByte, 0)
 
             ' The extra byte holds only the False spare bit, so it is zero and is dropped here.
@@ -207,25 +205,25 @@ Partial Public Class LngEditForm
             End If
         End Try
 
-        Dim unknownBytesLen As Integer = 0
+        Dim charTableLen As Integer = 0
 
         ' Each table entry, placeholders included, takes two bytes, matching the writes below.
         For numblock = 0 To nChBlockCount - 1
 
             Dim charBlock As ArrayList = bloks(numblock)
             For charindex = 0 To charBlock.Count - 1
-                unknownBytesLen += 2
+                charTableLen += 2
             Next
         Next
 
         ' The first 4 bytes are the zero int written before the label table. A long label takes 4
         ' bytes in the main table and 4 more in the overflow table.
-        Dim labelListFalneSize As Integer = 4
+        Dim labelTableSize As Integer = 4
         For lbelindex = 0 To labelLengthList.Count - 1
             If labelLengthList(lbelindex) <= 255 Then
-                labelListFalneSize += 4
+                labelTableSize += 4
             Else
-                labelListFalneSize += 8
+                labelTableSize += 8
             End If
         Next
         ' mem is where TextPackVersion starts: header bytes, 2 bytes of label count, then seven
@@ -238,10 +236,10 @@ Partial Public Class LngEditForm
         ' stream and label table, and then the end.
         bw.Write(mem + clh.TextPackVersion.Length)
         bw.Write(mem + clh.TextPackVersion.Length + clh.sLanguage.Length * 2)
-        bw.Write(mem + clh.TextPackVersion.Length + clh.sLanguage.Length * 2 + unknownBytesLen)
-        bw.Write(mem + clh.TextPackVersion.Length + clh.sLanguage.Length * 2 + unknownBytesLen + arrCharBlocksLastIndexes.Count * 4)
-        bw.Write(mem + clh.TextPackVersion.Length + clh.sLanguage.Length * 2 + unknownBytesLen + arrCharBlocksLastIndexes.Count * 4 + bytesByte.Length)
-        bw.Write(mem + clh.TextPackVersion.Length + clh.sLanguage.Length * 2 + unknownBytesLen + arrCharBlocksLastIndexes.Count * 4 + bytesByte.Length + labelListFalneSize)
+        bw.Write(mem + clh.TextPackVersion.Length + clh.sLanguage.Length * 2 + charTableLen)
+        bw.Write(mem + clh.TextPackVersion.Length + clh.sLanguage.Length * 2 + charTableLen + arrCharBlocksLastIndexes.Count * 4)
+        bw.Write(mem + clh.TextPackVersion.Length + clh.sLanguage.Length * 2 + charTableLen + arrCharBlocksLastIndexes.Count * 4 + bytesByte.Length)
+        bw.Write(mem + clh.TextPackVersion.Length + clh.sLanguage.Length * 2 + charTableLen + arrCharBlocksLastIndexes.Count * 4 + bytesByte.Length + labelTableSize)
         bw.Write(clh.unkInt)
         bw.Write(clh.TextPackVersion)
         ' Characters are written one at a time because Write(String) would add a length prefix the
@@ -249,15 +247,14 @@ Partial Public Class LngEditForm
         For i As Integer = 0 To clh.sLanguage.Length - 1
             bw.Write(clh.sLanguage(i))
         Next
-        For Index_0 As Integer = 0 To nChBlockCount - 1
+        For numblock As Integer = 0 To nChBlockCount - 1
 
-            Dim block As ArrayList = bloks(Index_0)
-            For Index_0_0 As Integer = 0 To block.Count - 1
-                Dim ci As ChInfo = block(Index_0_0)
+            Dim block As ArrayList = bloks(numblock)
+            For charindex As Integer = 0 To block.Count - 1
+                Dim ci As ChInfo = block(charindex)
 
                 If ci.bHasSub Then
-                    Dim bhz As Short = 0
-                    bw.Write(bhz)
+                    bw.Write(0S)
                 Else
                     bw.Write(ci.ch)
                 End If
@@ -292,7 +289,7 @@ Partial Public Class LngEditForm
 
         Dim nmbFisrtpart As Integer = 0
         bw.Write(nmbFisrtpart)
-        Dim labelsStingLens As New ArrayList
+        Dim labelsStringLens As New ArrayList
         Dim labelsStringsoffsetList As New ArrayList
         Dim arrBigElem As Integer = 0
         tsPB.Maximum = labelLengthList.Count
@@ -301,8 +298,8 @@ Partial Public Class LngEditForm
             tsPB.Value = labelIndex
 
             If labelLengthList(labelIndex) <= 255 Then
-                Dim StirngAdr As Byte = labelLengthList(labelIndex)
-                bw.Write(StirngAdr)
+                Dim lengthByte As Byte = labelLengthList(labelIndex)
+                bw.Write(lengthByte)
                 Dim bytesString() As Byte
                 Dim TextOFFSET_Write As Integer
                 TextOFFSET_Write = charTextOFFSETList(labelIndex)
@@ -316,8 +313,8 @@ Partial Public Class LngEditForm
                 arrBigElem += 1
                 ' A zero length byte marks a label longer than 255. Its length and offset go to
                 ' the overflow table.
-                Dim StirngAdr As Byte = 0
-                bw.Write(StirngAdr)
+                Dim lengthByte As Byte = 0
+                bw.Write(lengthByte)
                 Dim Lwrite As Byte
                 ' This is the high byte of the length. For 300 it is 1.
                 Lwrite = Math.Floor(labelLengthList(labelIndex) / 256)
@@ -327,7 +324,7 @@ Partial Public Class LngEditForm
                 bw.Write(beforewrite)
                 bw.Write(Lwrite)
                 labelsStringsoffsetList.Add(charTextOFFSETList(labelIndex))
-                labelsStingLens.Add(labelLengthList(labelIndex))
+                labelsStringLens.Add(labelLengthList(labelIndex))
 
             End If
             Application.DoEvents()
@@ -336,16 +333,16 @@ Partial Public Class LngEditForm
         Dim j As Integer
         Dim SetString As Integer
 
-        tsPB.Maximum = labelsStingLens.Count
+        tsPB.Maximum = labelsStringLens.Count
         tsPB.Value = 0
-        For i As Integer = 0 To labelsStingLens.Count - 1
+        For i As Integer = 0 To labelsStringLens.Count - 1
             tsPB.Value = i
             j = labelLengthList.Count + i
 
             ' These steps give the low byte of the length. For 300: 1 * 256 - 300 = -44, which
             ' becomes 44, and 1 * 256 + 44 = 300.
-            L = Math.Floor(labelsStingLens(i) / 256)
-            L = L * 256 - labelsStingLens(i)
+            L = Math.Floor(labelsStringLens(i) / 256)
+            L = L * 256 - labelsStringLens(i)
             If L > 0 Then
                 L = 256 - L
             Else
