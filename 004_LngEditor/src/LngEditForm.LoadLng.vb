@@ -10,12 +10,11 @@ Partial Public Class LngEditForm
 
 #Region "Sub Routines"
     Private Sub SaveAsTxt(ByVal sf As String)
-        Dim fi276 As New System.IO.FileInfo(sf)
-        Dim sw276 As New IO.StreamWriter(sf, False, System.Text.Encoding.Unicode)
+        Dim sw As New IO.StreamWriter(sf, False, System.Text.Encoding.Unicode)
         For i As Integer = 0 To SarrText.Count - 1
-            sw276.WriteLine(i + 1 & ": " & SarrText(i))
+            sw.WriteLine(i + 1 & ": " & SarrText(i))
         Next
-        sw276.Close()
+        sw.Close()
         MsgBox("保存文件", MsgBoxStyle.Information, "语言包编辑器_示例汉化")
     End Sub
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
@@ -90,20 +89,17 @@ Partial Public Class LngEditForm
 
         Dim strTPVers As String = ""
         For i As Integer = 0 To clh.TextPackVersion.Length - 1
-            Dim chtpv As Char = ChrW(clh.TextPackVersion(i))
-            strTPVers &= chtpv
+            strTPVers &= ChrW(clh.TextPackVersion(i))
         Next
         clh.TextPkgVers = strTPVers
 
         ' Char Specification
-        fs.Seek(clh.nBlockSpec, SeekOrigin.Begin)
         fs.Seek(clh.nBlockSpec, SeekOrigin.Begin)
         Dim arrCharsSpec_ As New ArrayList
 
         nBlkCharLen = CType((clh.nBlockPos1 - clh.nBlockSpec) / 2, Integer)
 
         Dim arrSpecSpl() As Char = br.ReadChars(nBlkCharLen)
-        Dim arrSpecText As String = ""
         For i As Integer = 1 To nBlkCharLen
             If Not arrSpecSpl(i - 1) = Chr(0) Then
                 arrCharsSpec_.Add(arrSpecSpl(i - 1))
@@ -144,8 +140,6 @@ Partial Public Class LngEditForm
         Dim arrTextSpl() As Byte = br.ReadBytes(nBlkTextSize)
         bitarr = New BitArray(arrTextSpl)
         Dim arrBSize As Integer = arrTextSpl.Length
-        Dim sTextHex As String = ""
-        Dim sTextHexFull As String = ""
 
         Dim c1, x As Integer
         c1 = 0
@@ -217,7 +211,7 @@ Partial Public Class LngEditForm
                     Dim s2_bin As String = ""
                     If sa_bin.Count > 0 Then
                         Dim aa1 As ArrayList = CType(sa_bin(sa_bin.Count - 1), ArrayList)
-                        s2_bin = CType(aa1(a2) & s2_bin, String)
+                        s2_bin = aa1(a2) & s2_bin
                     End If
                     If (c3 Mod 2) = 0 Then
                         s2_bin &= "1"
@@ -458,12 +452,12 @@ Partial Public Class LngEditForm
                 tsPB.Maximum = dlang.ChildNodes.Count
                 tsPB.Value = 0
                 Dim c2 As Integer = 0
-                For Each xand As Xml.XmlNode In dlang.ChildNodes
+                For Each nd As Xml.XmlNode In dlang.ChildNodes
                     c2 += 1
                     Application.DoEvents()
                     tsPB.Value = c2
-                    Dim sid As String = xand.Attributes("ID").Value
-                    Dim sdes As String = xand.InnerText
+                    Dim sid As String = nd.Attributes("ID").Value
+                    Dim sdes As String = nd.InnerText
                     Try
                         Dim lvi As ListViewItem = lvLabels.Items.Find(sid, False)(0)
                         lvi.SubItems(2).Text = sdes
@@ -490,12 +484,10 @@ Partial Public Class LngEditForm
 
 #Region "Functions"
     Function GetIntFromBytes(ByVal ba() As Byte) As Integer
-        Dim nrt As Integer = 0
         If ba.Length <> 4 Then
             ReDim Preserve ba(3)
         End If
-        nrt = BitConverter.ToInt32(ba, 0)
-        Return nrt
+        Return BitConverter.ToInt32(ba, 0)
     End Function
 
 
@@ -554,12 +546,12 @@ Partial Public Class LngEditForm
         If cbShowToolTip.Checked = True Then
             Dim stxt, sdes As String
 
-            stxt = CType(e.Item.SubItems(1), ListViewItem.ListViewSubItem).Text
-            sdes = CType(e.Item.SubItems(2), ListViewItem.ListViewSubItem).Text
+            stxt = e.Item.SubItems(1).Text
+            sdes = e.Item.SubItems(2).Text
             If stxt.Length > 120 Then
                 stxt = stxt.Substring(0, 110) & " ..."
             End If
-            ToolTip1.ToolTipTitle = "ID: " & CType(e.Item.SubItems(0), ListViewItem.ListViewSubItem).Text & "   长度: " & CType(e.Item.SubItems(1), ListViewItem.ListViewSubItem).Text.Length
+            ToolTip1.ToolTipTitle = "ID: " & e.Item.SubItems(0).Text & "   长度: " & e.Item.SubItems(1).Text.Length
             If IsNothing(sdes) OrElse sdes.Length = 0 Then
                 ToolTip1.Show(stxt, lvLabels)
             Else
@@ -579,14 +571,14 @@ Partial Public Class LngEditForm
             If Not IsNothing(lv) Then
                 lvi_ = lv
                 Dim stxt, sdes As String
-                stxt = CType(lv.SubItems(1), ListViewItem.ListViewSubItem).Text
-                sdes = CType(lv.SubItems(2), ListViewItem.ListViewSubItem).Text
+                stxt = lv.SubItems(1).Text
+                sdes = lv.SubItems(2).Text
 
                 If stxt.Length > 120 Then
                     stxt = stxt.Substring(0, 110) & " ..."
                 End If
 
-                ToolTip1.ToolTipTitle = "ID: " & CType(lv.SubItems(0), ListViewItem.ListViewSubItem).Text & "   长度: " & CType(lv.SubItems(1), ListViewItem.ListViewSubItem).Text.Length
+                ToolTip1.ToolTipTitle = "ID: " & lv.SubItems(0).Text & "   长度: " & lv.SubItems(1).Text.Length
                 If IsNothing(sdes) OrElse sdes.Length = 0 Then
                     ToolTip1.Show(stxt, lvLabels, New System.Drawing.Point(e.X + 20, e.Y))
                 Else
