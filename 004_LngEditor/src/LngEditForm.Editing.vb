@@ -363,9 +363,9 @@ Partial Public Class LngEditForm
                     tbLab.Text = new_str
                 End If
 
-                Dim kk_id As Integer
-                Integer.TryParse(lvLabels.Items(i).Tag, kk_id)
-                SarrText(kk_id - 1) = new_str
+                Dim lbl_id As Integer
+                Integer.TryParse(lvLabels.Items(i).Tag, lbl_id)
+                SarrText(lbl_id - 1) = new_str
                 SaveChangesToolStripMenuItem.Enabled = True
             End If
             ' The bar ends at Count - 1, not at Maximum.
@@ -398,10 +398,10 @@ Partial Public Class LngEditForm
         If Not IsNothing(dlg.SelStringID) Then
             Try
                 ' SelStringID is matched against the item key, which is the decimal ID.
-                Dim s_label As ListViewItem = lvLabels.Items.Find(dlg.SelStringID, False)(0)
-                s_label.Focused = True
-                s_label.Selected = True
-                s_label.EnsureVisible()
+                Dim li As ListViewItem = lvLabels.Items.Find(dlg.SelStringID, False)(0)
+                li.Focused = True
+                li.Selected = True
+                li.EnsureVisible()
             Catch ex As Exception
 
             End Try
@@ -419,10 +419,10 @@ Partial Public Class LngEditForm
             Dim dlg As DesDlg = New DesDlg
             dlg.Font = Me.Font
             dlg.LanguageEdition = SarrText(0)
-            Dim obs As Integer = 0
-            Integer.TryParse(lstv.SelectedItems(0).Tag, obs)
+            Dim lbl_id As Integer = 0
+            Integer.TryParse(lstv.SelectedItems(0).Tag, lbl_id)
             dlg.isInHex = chbInHex.Checked
-            dlg.StringID = obs
+            dlg.StringID = lbl_id
             dlg.LanguageDescriptionFilePath = xmlf
 
             If (dlg.ShowDialog() = Windows.Forms.DialogResult.OK) Then
@@ -577,13 +577,13 @@ Partial Public Class LngEditForm
 
                     ' The root element is expected as the document's first child, as in the files
                     ' written by the save handlers.
-                    Dim VM As XmlNode = XMLDoc.ChildNodes(0)
-                    tsPB.Maximum = VM.ChildNodes.Count
+                    Dim root As XmlNode = XMLDoc.ChildNodes(0)
+                    tsPB.Maximum = root.ChildNodes.Count
                     tsPB.Value = 0
                     Dim counter As Integer = 0
 
-                    ' This resets the sort so that position kk_id - 1 holds the entry whose ID is
-                    ' kk_id. The lookup below depends on it.
+                    ' This resets the sort so that position node_id - 1 holds the entry whose ID is
+                    ' node_id. The lookup below depends on it.
                     bSort_Col1 = False
                     lvLabels.ListViewItemSorter = New ListViewItemComparer(0, bSort_Col1)
                     Try
@@ -591,25 +591,25 @@ Partial Public Class LngEditForm
                     Catch ex As Exception
 
                     End Try
-                    Dim check_num As Boolean = False
+                    Dim check_chars As Boolean = False
                     ' Declining skips the per-character check, so invalid characters can be
                     ' applied.
-                    If MsgBox("Do you whant validate every symbol? (Very slow but safe)", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "语言包编辑器_示例工作室") = MsgBoxResult.Yes Then check_num = True
-                    For Each nd As XmlNode In VM.ChildNodes
+                    If MsgBox("Do you whant validate every symbol? (Very slow but safe)", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "语言包编辑器_示例工作室") = MsgBoxResult.Yes Then check_chars = True
+                    For Each nd As XmlNode In root.ChildNodes
                         Dim id_st As String = nd.Attributes("ID").Value
                         Dim new_text As String = nd.InnerText
 
-                        Dim test_text As Boolean = True
+                        Dim is_valid As Boolean = True
 
-                        If check_num Then
+                        If check_chars Then
                             ' This overload checks every character against symb and ignores
                             ' chNotControl. An empty string passes.
-                            test_text = IsValidText(new_text)
+                            is_valid = IsValidText(new_text)
                         End If
 
                         ' Nodes before the invalid one have already been applied and marked; only
                         ' the rest are skipped.
-                        If Not test_text Then
+                        If Not is_valid Then
                             MsgBox("String NOT VALID!!! (contain unsupported symbol)" & vbCrLf & vbCrLf & new_text & vbCrLf & vbCrLf & "Apply Changes File - Stoped.", MsgBoxStyle.Exclamation, "语言包编辑器_示例工作室")
                             tsPB.Maximum = 0
                             tsPB.Value = 0
@@ -617,23 +617,23 @@ Partial Public Class LngEditForm
                         End If
 
                         Application.DoEvents()
-                        Dim kk_id As Integer
-                        Integer.TryParse(id_st, kk_id)
+                        Dim node_id As Integer
+                        Integer.TryParse(id_st, node_id)
                         Dim lvitem As ListViewItem = Nothing
                         ' The ID is used as a list position, so this only finds the right row
                         ' while the list is in column-0 order with flag False. That is why the
                         ' sort is reset above, and why new entries are only ever appended. IDs
                         ' outside 1..Count are skipped silently and not counted.
-                        If kk_id >= 1 AndAlso kk_id <= lvLabels.Items.Count Then lvitem = lvLabels.Items(kk_id - 1)
+                        If node_id >= 1 AndAlso node_id <= lvLabels.Items.Count Then lvitem = lvLabels.Items(node_id - 1)
                         If Not IsNothing(lvitem) Then
                             counter = counter + 1
                             With lvitem
                                 If .Selected Then tbLab.Text = new_text
                                 .ImageIndex = 0
                                 .SubItems(1).Text = new_text
-                                Dim kk_idlvl As Integer
-                                Integer.TryParse(.Tag, kk_idlvl)
-                                SarrText(kk_idlvl - 1) = new_text
+                                Dim lbl_id As Integer
+                                Integer.TryParse(.Tag, lbl_id)
+                                SarrText(lbl_id - 1) = new_text
                                 tsPB.Value = counter
                             End With
                         End If
