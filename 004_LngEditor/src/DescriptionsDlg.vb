@@ -62,7 +62,7 @@ Public Class DescriptionsDlg
     ''' Compares the text of the clicked column with culture-aware String.Compare. A missing sub
     ''' item returns 0.
     ''' </summary>
-    Public Class ListViewItemComparer1
+    Public Class ListViewItemComparerStr
         Implements IComparer
 
         Private col As Integer
@@ -644,7 +644,7 @@ Public Class DescriptionsDlg
 
             If e.Column = 1 Then
                 bSort_Col2 = Not bSort_Col2
-                Me.lvLangDes.ListViewItemSorter = New ListViewItemComparer1(e.Column, bSort_Col2)
+                Me.lvLangDes.ListViewItemSorter = New ListViewItemComparerStr(e.Column, bSort_Col2)
             End If
 
             Try

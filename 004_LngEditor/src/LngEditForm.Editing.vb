@@ -252,10 +252,10 @@ Partial Public Class LngEditForm
                 lvLabels.ListViewItemSorter = New ListViewItemComparer(e.Column, bSort_Col1)
             ElseIf (e.Column = 1) Then
                 bSort_Col2 = Not bSort_Col2
-                lvLabels.ListViewItemSorter = New ListViewItemComparer1(e.Column, bSort_Col2)
+                lvLabels.ListViewItemSorter = New ListViewItemComparerStr(e.Column, bSort_Col2)
             ElseIf (e.Column = 2) Then
                 bSort_Col3 = Not bSort_Col3
-                lvLabels.ListViewItemSorter = New ListViewItemComparer1(e.Column, bSort_Col3)
+                lvLabels.ListViewItemSorter = New ListViewItemComparerStr(e.Column, bSort_Col3)
             End If
             Try
                 ' This throws when nothing is selected; the error is ignored.

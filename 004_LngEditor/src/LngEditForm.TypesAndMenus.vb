@@ -3,16 +3,6 @@ Imports System.Runtime.InteropServices
 Partial Public Class LngEditForm
     Inherits System.Windows.Forms.Form
 
-#Region "FIELDS"
-
-#Region "Arrays"
-#End Region
-
-#End Region
-
-#Region "Controls"
-#End Region
-
 #Region "TYPES"
 
     Public Class ChInfo
@@ -99,7 +89,7 @@ Partial Public Class LngEditForm
 
     End Class
 
-    Public Class ListViewItemComparer1
+    Public Class ListViewItemComparerStr
         Implements IComparer
 
         Private col As Integer
@@ -151,11 +141,11 @@ Partial Public Class LngEditForm
 
         'If the selected line is in desription 
         '(with index where its assigned to some line) 
-        Dim b As Boolean = True
+        Dim bAsk As Boolean = True
         ' Items showing image 1 are deleted without asking first.
-        If Me.lvLabels.Items(index).ImageIndex = 1 Then b = False
+        If Me.lvLabels.Items(index).ImageIndex = 1 Then bAsk = False
 
-        If b Then
+        If bAsk Then
             If MsgBox("DO YOU REALY WHANT DELETE THIS LABEL ???" & vbCrLf & vbCrLf & _
                       "After deleting if you use description - descriptions positions may be not valid" & _
                       vbCrLf & "And will be Reordered Labels Indexes!", _
@@ -439,8 +429,7 @@ Partial Public Class LngEditForm
         For i As Integer = 0 To ar.Length - 1
             ' Each version byte becomes one char of the same code, so bytes 0 to 255 map to chars
             ' U+0000 to U+00FF.
-            Dim c As Char = ChrW(ar(i))
-            sTPV = sTPV & c
+            sTPV = sTPV & ChrW(ar(i))
         Next
 
 
@@ -450,8 +439,8 @@ Partial Public Class LngEditForm
         Dim arLng As New ArrayList
         ' If the count is 0, the range is 0 To -1 and nothing is read.
         For i As Integer = 0 To nCountLanguages - 1
-            Dim nT9 As Byte = br.ReadByte
-            arLng.Add(nT9)
+            Dim nLng As Byte = br.ReadByte
+            arLng.Add(nLng)
         Next
         ' The T9 list always starts at byte 63, whatever the language count is. From byte 13, at
         ' most 50 language bytes fit before it.
