@@ -354,9 +354,9 @@ Public Class CanonicalHaffmanClass
     Dim incBits As New System.Collections.BitArray(0)
     toReturn.Add(listarrg.Replace("1", "0"))
 
-    Dim itemasdasd As Integer = 0
+    Dim nextItem As Integer = 0
     Do
-      Dim item As Integer = itemasdasd
+      Dim item As Integer = nextItem
       Application.DoEvents()
       While item < toReturn.Count
         Dim chars() As Char = New Char(toReturn.Item(item).ToCharArray.Length - 1) {}
@@ -404,8 +404,8 @@ Public Class CanonicalHaffmanClass
         If chek = "" Then
           Return toReturn
         End If
-        itemasdasd += 1
-        item = itemasdasd
+        nextItem += 1
+        item = nextItem
         item += 1
       End While
     Loop
@@ -581,8 +581,7 @@ Public Class CanonicalHaffmanClass
     If incbytesarray.Length < 4 Then
       incbytesarray(4) = 0
     End If
-    Dim UU As Integer = BitConverter.ToInt32(incbytesarray, 0)
-    count = Convert.ToInt32(UU + 1)
+    count = BitConverter.ToInt32(incbytesarray, 0) + 1
     countbytesArray = BitConverter.GetBytes(count)
     newincbitsArray = New System.Collections.BitArray(countbytesArray)
 

@@ -23,11 +23,7 @@ Friend Class Tree
   Public Sub traverse(ByVal code As String, ByVal h As Huffman, ByVal weights() As Integer, ByVal ar As ArrayList)
     If leaf = True Then
 
-      Dim zxc As UnicodeSymbol = DirectCast(ar(character), UnicodeSymbol)
-
-      Dim symb As Char = zxc.symbolsmane
-
-      CanonicalHaffmanClass.fd(code, symb)
+      CanonicalHaffmanClass.fd(code, DirectCast(ar(character), UnicodeSymbol).symbolsmane)
       h.code(character) = code
     End If
     If child0 IsNot Nothing Then
