@@ -81,7 +81,7 @@ Public Class CompareFilesDlg
         ' Length is narrowed to Integer, so a file of 2 GiB or more throws OverflowException here.
         Dim nSize As Integer = fInF.Length
         Dim fs As IO.FileStream
-        Dim i, j, k, x, m, nPosInBit, nPosInByte As Integer
+        Dim i, j, k, x, m As Integer
 
         Try
             ' Any open failure shows this message and leaves the list as it was.
@@ -121,23 +121,21 @@ Public Class CompareFilesDlg
         Dim sLines As String = ""
         i = 0
         For i = 0 To clh.TextPackVersion.Length - 1
-            Dim ch As Char
             ' Each version byte is widened to a char of the same code value.
-            ch = CType(ChrW(clh.TextPackVersion(i)), Char)
-            sLines &= ch
+            sLines &= ChrW(clh.TextPackVersion(i))
         Next
         clh.TextPkgVers = sLines
 
-        Dim Str As Integer
+        Dim nChars As Integer
         fs.Seek(clh.nBlockSpec, 0)
 
         Dim symb As New ArrayList
         ' The symbol table runs from nBlockSpec to nBlockPos1 at 2 bytes per char. NUL chars are
         ' stored as Integer 0, not as Char.
-        Str = (clh.nBlockPos1 - clh.nBlockSpec) / 2
-        Dim chars() As Char = bR.ReadChars(Str)
+        nChars = (clh.nBlockPos1 - clh.nBlockSpec) / 2
+        Dim chars() As Char = bR.ReadChars(nChars)
         Dim s As String = ""
-        For i = 1 To Str
+        For i = 1 To nChars
             If chars(i - 1) <> ChrW(0) Then
                 symb.Add(chars(i - 1))
             Else
@@ -176,7 +174,6 @@ Public Class CompareFilesDlg
         Dim lstr As Integer = biArray.Length
         Dim binstr As BitArray
         s = ""
-        Dim binstr2 As String = ""
         k = 0
         binstr = New BitArray(8)
         For i = 0 To 8 * lstr - 1
@@ -204,12 +201,12 @@ Public Class CompareFilesDlg
         While fs.Position < nSize
 
             k = k + 1
-            Dim BytesValue As Byte = CType(bR.ReadByte, Byte)
+            Dim BytesValue As Byte = bR.ReadByte
             x = x + BytesValue
             Dim bytesBitPos() As Byte
             Dim posBit As Integer
             Dim posCh As Integer
-            If BytesValue = CType(0, Byte) AndAlso k > 1 AndAlso k <= clh.numVisibleLabels Then
+            If BytesValue = 0 AndAlso k > 1 AndAlso k <= clh.numVisibleLabels Then
                 posBit = My.Forms.LngEditForm.GetIntFromBytes(bR.ReadBytes(2))
                 posCh = My.Forms.LngEditForm.GetIntFromBytes(bR.ReadBytes(1))
                 saBitPos.Add(posBit)
@@ -297,11 +294,10 @@ Public Class CompareFilesDlg
             Me.symb = New ArrayList
         End If
         Me.symb.Clear()
-        Dim xyz As New ArrayList
-        Dim abc As New ArrayList
+        Dim firstSymbPos As New ArrayList
         Dim summbit As Integer = 0
         Dim codesbl As Integer = 0
-        ' bitPos gets one entry per code length, and xyz is built over the same range so the two
+        ' bitPos gets one entry per code length, and firstSymbPos is built over the same range so the two
         ' stay index-aligned. For a non-empty length, the entry counts the bHasSub entries of its
         ' block.
         For i = 0 To arrCharBlocksLastIndexes.Count - 2
@@ -340,10 +336,10 @@ Public Class CompareFilesDlg
 
         Dim cntch As Integer = 0
         For i = 0 To arrCharBlocksLastIndexes.Count - 2
-            ' xyz(len) is the position in Me.symb of the first plain char of that length's block.
+            ' firstSymbPos(len) is the position in Me.symb of the first plain char of that length's block.
             ' It is 0 when the block has none.
             If arrCharBlocksLastIndexes.Item(i) = 0 Then
-                xyz.Add(0)
+                firstSymbPos.Add(0)
 
             Else
 
@@ -363,7 +359,7 @@ Public Class CompareFilesDlg
                     Next
 
                     If htodo = False Then
-                        xyz.Add(0)
+                        firstSymbPos.Add(0)
                         Exit For
                     End If
 
@@ -373,7 +369,7 @@ Public Class CompareFilesDlg
                             ' The first equal char wins, so a char repeated in Me.symb resolves to
                             ' its earliest position.
                             If Me.symb(k) = c Then
-                                xyz.Add(k)
+                                firstSymbPos.Add(k)
                                 GoTo OK
                             End If
                         Next
@@ -416,7 +412,7 @@ OK:
 
                 End Try
                 ' At length i2, a code value below bitPos(i2) is a prefix of a longer code, so one
-                ' more bit is read. Otherwise the char is Me.symb(xyz(i2) + sum - bitPos(i2)). For
+                ' more bit is read. Otherwise the char is Me.symb(firstSymbPos(i2) + sum - bitPos(i2)). For
                 ' example, with bitPos(1) = 1, a first bit of 1 stops at once.
                 While sum < bitPos.Item(i2)
                     nC = nC + 1
@@ -433,7 +429,7 @@ OK:
                 End While
                 Dim indexForSymb As Integer = 0
                 Try
-                    indexForSymb = xyz.Item(i2)
+                    indexForSymb = firstSymbPos.Item(i2)
                 Catch ex As Exception
                     indexForSymb = 0
                 End Try
