@@ -71,7 +71,6 @@ Public Class DesDlg
             ' An ID that fails to parse compares as 0 and sorts to the front.
             Integer.TryParse(sid1, iid1)
             Integer.TryParse(sid2, iid2)
-            iid1.CompareTo(iid2)
 
             Return iid1.CompareTo(iid2)
 

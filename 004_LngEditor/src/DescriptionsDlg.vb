@@ -179,9 +179,9 @@ Public Class DescriptionsDlg
 
             Dim bIsIn As Boolean = False
             For Each lvi As ListViewItem In lvLangDesFiles.Items
-                ' File names are matched case-insensitively, and only the first match is handled
-                ' (see 587). Declining the merge still leaves bIsIn True, so the file is neither
-                ' merged nor copied.
+                ' File names are matched case-insensitively, and only the first match is handled.
+                ' Declining the merge still leaves bIsIn True, so the file is neither merged nor
+                ' copied.
                 If lvi.SubItems(1).Text.ToLower.Equals(fiSource.Name.ToLower) Then
                     bIsIn = True
                     If MsgBox("Current Language Pack Description already exists" & vbCrLf & _
@@ -224,7 +224,7 @@ Public Class DescriptionsDlg
                     xmldocsource.XmlResolver = Nothing
                     xmldocsource.Load(fiSource.FullName)
                     ' The source is sorted first, so new entries are appended in ID order. The
-                    ' save at 614 sorts the combined set again.
+                    ' save after the loop sorts the combined set again.
                     ReorderXml(xmldocsource)
                     Dim xmlnodesourcestrings As XmlNode = xmldocsource("字串")
                     If IsNothing(xmlnodesourcestrings) Then
@@ -388,10 +388,6 @@ Public Class DescriptionsDlg
             If MsgBox("Do you realy delete this item?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                 Dim strFp As String = lvLangDesFiles.SelectedItems(0).Tag
 
-                If Not IsNothing(lvLangDes.Tag) Then
-                    Dim xmlsel As Xml.XmlDocument = lvLangDes.Tag
-                    xmlsel = Nothing
-                End If
                 lvLangDesFiles.Items.Remove(lvLangDesFiles.SelectedItems(0))
                 ' The tag is cleared before another row gets selected, so the save in
                 ' lvLangDesFiles_SelectedIndexChanged skips the removed file's document.
@@ -482,7 +478,6 @@ Public Class DescriptionsDlg
             IDy = 0
             Integer.TryParse(xstrID, IDx)
             Integer.TryParse(ystrID, IDy)
-            IDx.CompareTo(IDy)
             Return IDx.CompareTo(IDy)
         End Function
 
@@ -604,7 +599,7 @@ Public Class DescriptionsDlg
 
                 Dim xmlnodeoldstrings As XmlNode = xmlsel("字串")
                 ' The node is removed from the document before the row, and the document is saved
-                ' at 885.
+                ' below.
                 xmlnodeoldstrings.RemoveChild(xmlNodeTag)
 
                 Me.lvLangDes.Items.Remove(lvLangDes.SelectedItems(0))
