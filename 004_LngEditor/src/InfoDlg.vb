@@ -44,27 +44,27 @@ Public Class InfoDlg
         ' moved.
         For i = 0 To arr.Count - 1
             If i Mod 2 = 0 Then
-                Dim obj1, obj2 As Single
+                Dim pos1, pos2 As Single
                 ' Rnd returns a value in [0, 1), so CInt rounds to indices 0..10 (l1 to l11). For
                 ' example, 0.96 * 10 = 9.6 becomes 10.
-                obj1 = Rnd(20) * 10
-                obj2 = Rnd(20) * 10
+                pos1 = Rnd(20) * 10
+                pos2 = Rnd(20) * 10
                 Dim str1, str2 As String
-                str1 = CType(arr.Item(CInt(obj1)), Label).Text
-                str2 = CType(arr.Item(CInt(obj2)), Label).Text
-                CType(arr.Item(CInt(obj1)), Label).Text = str2
-                CType(arr.Item(CInt(obj2)), Label).Text = str1
+                str1 = CType(arr.Item(CInt(pos1)), Label).Text
+                str2 = CType(arr.Item(CInt(pos2)), Label).Text
+                CType(arr.Item(CInt(pos1)), Label).Text = str2
+                CType(arr.Item(CInt(pos2)), Label).Text = str1
             Else
-                Dim obj1, obj2 As Single
-                obj1 = Rnd(20) * 10
-                obj2 = Rnd(20) * 10
+                Dim pos1, pos2 As Single
+                pos1 = Rnd(20) * 10
+                pos2 = Rnd(20) * 10
                 Dim str1, str2 As String
-                ' 19 - obj lies in (9, 19], giving indices 9..19 (l10 to l20). The two halves
+                ' 19 - pos lies in (9, 19], giving indices 9..19 (l10 to l20). The two halves
                 ' share l10 and l11.
-                str1 = CType(arr.Item(CInt(19 - obj1)), Label).Text
-                str2 = CType(arr.Item(CInt(19 - obj2)), Label).Text
-                CType(arr.Item(CInt(19 - obj1)), Label).Text = str2
-                CType(arr.Item(CInt(19 - obj2)), Label).Text = str1
+                str1 = CType(arr.Item(CInt(19 - pos1)), Label).Text
+                str2 = CType(arr.Item(CInt(19 - pos2)), Label).Text
+                CType(arr.Item(CInt(19 - pos1)), Label).Text = str2
+                CType(arr.Item(CInt(19 - pos2)), Label).Text = str1
             End If
         Next
     End Sub

@@ -163,23 +163,17 @@ Public Class SpecialDlg
         Return str
     End Function
     Private Function IntToHex(ByVal int As Integer) As String
-        Dim str As String = ""
         Dim ba() As Byte = BitConverter.GetBytes(int)
-        str = ByteArrayToString(ba)
-        Return str
+        Return ByteArrayToString(ba)
     End Function
     Private Function Int16ToHex(ByVal int As Int16) As String
-        Dim str As String = ""
         Dim ba() As Byte = BitConverter.GetBytes(int)
-        str = ByteArrayToString(ba)
-        Return str
+        Return ByteArrayToString(ba)
     End Function
     Private Function GetIntFromBytes(ByVal ba() As Byte) As Integer
-        Dim ret As Integer = 0
         ' Shorter arrays are padded with zero bytes and longer ones cut to four: {1, 2} becomes
         ' {1, 2, 0, 0}, which reads as 513 on little-endian.
         If ba.Length <> 4 Then ReDim Preserve ba(3)
-        ret = BitConverter.ToInt32(ba, 0)
-        Return ret
+        Return BitConverter.ToInt32(ba, 0)
     End Function
 End Class
