@@ -181,18 +181,12 @@ Public Class AddCharForm
     End Function
 
     Private Function IntToHex(ByVal int As Integer) As String
-        Dim st As String = ""
-
         ' Not inverted, so the low byte comes first: 65 gives "41 00 00 00".
-        st = ByteArrayToString(BitConverter.GetBytes(int))
-
-        Return st
+        Return ByteArrayToString(BitConverter.GetBytes(int))
     End Function
 
     Private Function Int16ToHex(ByVal int As Integer, Optional ByVal bInvert As Boolean = False) As String
-        Dim st As String = ""
-
-        st = ByteArrayToString(BitConverter.GetBytes(int), bInvert)
+        Dim st As String = ByteArrayToString(BitConverter.GetBytes(int), bInvert)
         ' GetBytes is little-endian, and bInvert reads the bytes back high byte first, so the two
         ' zero high bytes lead and are dropped here. Example: AscW("A") = 65 gives "00 00 00 41",
         ' which becomes "00 41"; U+4E2D gives "4E 2D".
@@ -202,7 +196,6 @@ Public Class AddCharForm
     End Function
 
     Private Function GetIntFromBytes(ByVal ba() As Byte) As Integer
-        GetIntFromBytes = 0
         ' ReDim Preserve pads a shorter array with zero bytes at the high end and cuts a longer
         ' one to four bytes. Example: {&H41} gives 65.
         If ba.Length <> 4 Then ReDim Preserve ba(3)
@@ -262,7 +255,6 @@ Public Class AddCharForm
 
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 Dim sToFile As String = .FileName
-                Dim inf As New FileInfo(sToFile)
                 Dim st As String
 
                 ' UTF-16 keeps any character the user added, including ones outside the system
