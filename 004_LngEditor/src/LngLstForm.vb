@@ -451,8 +451,7 @@ Public Class LngLstForm
             ' Zero-fills after the language IDs so the T9 block starts at offset 63. For example, a
             ' 4-byte header plus 3 IDs ends at 7, so 56 zero bytes follow.
             While (lngStream.Position < 63)
-                Dim b6 As Byte = 0
-                br.Write(b6)
+                br.Write(CByte(0))
             End While
             ' Language IDs must end before offset 63. This seek puts the T9 block at offset 63 whether
             ' or not the padding loop ran, so any language bytes past 62 are overwritten.
@@ -464,8 +463,7 @@ Public Class LngLstForm
 
             ' Zero-fills up to offset 112. If the T9 IDs already reach past 112, nothing is padded.
             While (lngStream.Position < 112)
-                Dim b6 As Byte = 0
-                br.Write(b6)
+                br.Write(CByte(0))
             End While
         Finally
             br.Close()

@@ -185,7 +185,7 @@ Public Class T9AdditionalForm
         Me.ResizeDlg()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click, _
+    Private Sub BlockButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click, _
         Button2.Click, _
                 Button3.Click, _
                         Button4.Click, Button5.Click, _
