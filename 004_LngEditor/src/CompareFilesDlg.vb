@@ -297,9 +297,9 @@ Public Class CompareFilesDlg
         Dim firstSymbPos As New ArrayList
         Dim summbit As Integer = 0
         Dim codesbl As Integer = 0
-        ' bitPos gets one entry per code length, and firstSymbPos is built over the same range so the two
-        ' stay index-aligned. For a non-empty length, the entry counts the bHasSub entries of its
-        ' block.
+        ' bitPos gets one entry per code length, and firstSymbPos is built over the same range so
+        ' the two stay index-aligned. For a non-empty length, the entry counts the bHasSub entries
+        ' of its block.
         For i = 0 To arrCharBlocksLastIndexes.Count - 2
             If arrCharBlocksLastIndexes.Item(i) = 0 Then
                 bitPos.Add(summbit)
@@ -336,8 +336,8 @@ Public Class CompareFilesDlg
 
         Dim cntch As Integer = 0
         For i = 0 To arrCharBlocksLastIndexes.Count - 2
-            ' firstSymbPos(len) is the position in Me.symb of the first plain char of that length's block.
-            ' It is 0 when the block has none.
+            ' firstSymbPos(len) is the position in Me.symb of the first plain char of that length's
+            ' block. It is 0 when the block has none.
             If arrCharBlocksLastIndexes.Item(i) = 0 Then
                 firstSymbPos.Add(0)
 
@@ -412,8 +412,8 @@ OK:
 
                 End Try
                 ' At length i2, a code value below bitPos(i2) is a prefix of a longer code, so one
-                ' more bit is read. Otherwise the char is Me.symb(firstSymbPos(i2) + sum - bitPos(i2)). For
-                ' example, with bitPos(1) = 1, a first bit of 1 stops at once.
+                ' more bit is read. Otherwise the char is Me.symb(firstSymbPos(i2) + sum -
+                ' bitPos(i2)). For example, with bitPos(1) = 1, a first bit of 1 stops at once.
                 While sum < bitPos.Item(i2)
                     nC = nC + 1
                     sum = sum << 1
